@@ -105,6 +105,9 @@ Friend Class frmCSG
 
     End Sub
 
+    Public Sub MakeSampleReceipt()
+    End Sub
+
     Private Sub frmCSG_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         '*******************************************************************
         '*  Function Description:

@@ -96,6 +96,9 @@ ErrorHandler:
     Exit Sub
   End Sub
 
+  Private Sub LaunchLogoEZ()
+  End Sub
+
   Private Sub btnConvertLogo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnConvertLogo.Click
     ' Errors from launching the logo utility are ignored.
     On Error GoTo ErrorHandler

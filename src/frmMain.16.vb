@@ -403,6 +403,15 @@ ContinueLoading:
 		frmMain_Closed(Me, New System.EventArgs())
 	End Sub
 	
+	Private Sub frmMain_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	End Sub
+	
+	Public Sub mnuFileNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	End Sub
+	
+	Public Sub mnuFileOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	End Sub
+	
 	Public Sub mnuFileNew_Popup(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuFileNew.Popup
 		mnuFileNew_Click(eventSender, eventArgs)
 	End Sub

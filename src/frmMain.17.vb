@@ -4,6 +4,9 @@ Imports VB = Microsoft.VisualBasic
 Partial Friend Class frmMain
 	Inherits System.Windows.Forms.Form
 	
+	Private Sub ParseFile(ByRef sFileName As String)
+	End Sub
+	
 	''' <summary>
 	''' Reads one printer command held as 1-based byte values in cmd(1..cmdLen), with cmdStr as its
 	''' spaced hex text. printSpeed is reset to 0 and set only by a 1D A0 command. Each branch ends

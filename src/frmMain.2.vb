@@ -2,8 +2,6 @@ Option Strict Off
 Option Explicit On
 Imports Microsoft.VisualBasic.Compatibility
 Imports VB = Microsoft.VisualBasic
-Imports Interop.Scripting
-Imports Interop.MSComDlg
 Imports Microsoft.VisualBasic.Compatibility.VB6
 Partial Friend Class frmMain
 	Inherits System.Windows.Forms.Form

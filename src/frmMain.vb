@@ -45,7 +45,7 @@ Private Shared m_InitializingDefInstance As Boolean
 ''' <summary>
 ''' Booleans start False, so a new form counts as saved and unchanged until code sets these flags.
 ''' </summary>
-Private mbNotSaved As Boolean
+Friend mbNotSaved As Boolean
 Private mbUserAdditionsChanged As Boolean
 Private msTriggerHelper As modGlobals.triggerCommandRecord
 ''' <summary>

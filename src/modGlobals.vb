@@ -100,6 +100,11 @@ Module modGlobals
     Dim r As Short
     Dim t As Short
     Dim printSpeed As Short
+    Dim maxTopMargin As Short
+    Dim maxBottomText As Short
+    Dim minBottomMargin As Short
+    Dim minLeapfrogMargin As Single
+    Dim sides As Short
   End Structure
 
   ''' <summary>

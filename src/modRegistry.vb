@@ -19,6 +19,11 @@ Module modRegistry
     Public Const R_MACHINE As Short = 1
     Public Const R_USER As Short = 2
 
+    ' Key the main form reads and writes its settings under: the same place as R_MACHINE.
+    Public Enum mnRegPrimaryKey As Short
+        HKEY_CURRENT_USER = R_MACHINE
+    End Enum
+
     'Error Code Returned By This Module...
     Public Const FAIL_GET As String = "F9z"
 

@@ -5,6 +5,11 @@ Imports stdole
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Module modRetailConditionalGraphics
 	
+	' Codes of timeDateType: time of day, every other day, start and end date.
+	Public Const CGT_TIME As Short = 0
+	Public Const CGT_EVERYOTHERDAY As Short = 1
+	Public Const CGT_START_END_DATE As Short = 2
+	
 	''' <summary>
 	''' Writes up to 100 logo entries, one per slot from 138 to 237, and returns how many were
 	''' written. Only slots whose rcgValid flag is set are written, so checkForRGCSelected must run
