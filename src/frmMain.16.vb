@@ -403,13 +403,74 @@ ContinueLoading:
 		frmMain_Closed(Me, New System.EventArgs())
 	End Sub
 	
-	Private Sub frmMain_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	''' <summary>
+	''' Saves unsaved work, keeps the window position in twips where frmMain_Load reads it, and
+	''' ends the program: the splash form that Application.Run was given is only hidden.
+	''' </summary>
+	Private Sub frmMain_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
+		SaveAXIFile()
+		If Not modRegistry.SaveRegSettingOk((mnRegPrimaryKey.HKEY_CURRENT_USER), "NORNENIA\EasyR\Utility", "FormLeft", CStr(Int(VB6.PixelsToTwipsX(Left)))) Then
+		End If
+		If Not modRegistry.SaveRegSettingOk((mnRegPrimaryKey.HKEY_CURRENT_USER), "NORNENIA\EasyR\Utility", "FormTop", CStr(Int(VB6.PixelsToTwipsY(Top)))) Then
+		End If
+		Application.Exit()
 	End Sub
 	
-	Public Sub mnuFileNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	''' <summary>
+	''' Starts a blank receipt format with no file, after saving unsaved work.
+	''' </summary>
+	Public Sub mnuFileNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuFileNew.Click
+		If Not SaveAXIFile() Then Exit Sub
+		
+		mAXIFile = ""
+		DefInstance.Text = System.Reflection.Assembly.GetExecutingAssembly.GetName.Name
+		Call ClearFields()
+		
+		tbCSGIndex.Text = VB6.Format(16, "")
+		Call UpdateCSGFields()
+		
+		tbRCGIndex.Text = VB6.Format(138, "")
+		Call UpdateRCGFields()
+		
+		tbFCGIndex.Text = VB6.Format(138, "")
+		Call UpdateFCGFields()
+		
+		tbLCIndex.Text = VB6.Format(192, "")
+		Call UpdateLCFields()
+		
+		tbNTIndex.Text = VB6.Format(64, "")
+		Call UpdateNTFields()
+		
+		mbNotSaved = False
 	End Sub
 	
-	Public Sub mnuFileOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	''' <summary>
+	''' Opens a receipt format file chosen in the open dialog, after saving unsaved work. The
+	''' dialog starts in the folder remembered as AXIFileDir.
+	''' </summary>
+	Public Sub mnuFileOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileOpen.Click
+		Dim mDialog As New OpenFileDialog
+		Dim sPath As String
+		
+		If Not SaveAXIFile() Then Exit Sub
+		
+		sPath = GetRegSetting(1, "NORNENIA\EasyR\Utility", "AXIFileDir")
+		If sPath = "F9z" Then
+			mDialog.InitialDirectory = ""
+		Else
+			mDialog.InitialDirectory = sPath
+		End If
+		mDialog.Title = "Open a Receipt Format File"
+		mDialog.DefaultExt = ".AXI"
+		mDialog.FileName = ""
+		mDialog.Filter = "AXI file (*.axi)|*.axi|All Files (*.*)|*.*"
+		If mDialog.ShowDialog() <> System.Windows.Forms.DialogResult.OK Or mDialog.FileName = "" Then Exit Sub
+		
+		mAXIFile = mDialog.FileName
+		If Not SaveRegSettingOk(1, "NORNENIA\EasyR\Utility", "AXIFileDir", System.IO.Path.GetDirectoryName(mAXIFile)) Then
+			MsgBox("Unable to save directory in Registry")
+		End If
+		Call InitOpen()
 	End Sub
 	
 	Public Sub mnuFileNew_Popup(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MnuFileNew.Popup

@@ -4,7 +4,116 @@ Imports VB = Microsoft.VisualBasic
 Partial Friend Class frmMain
 	Inherits System.Windows.Forms.Form
 	
+	''' <summary>
+	''' Reads a receipt format file as Save writes it back into the form. [HEX] commands go to
+	''' ParseCmdLine, the [TEXT] or [QUOTE] line after a trigger string command is that string for
+	''' the item msTriggerHelper names, and the text lines of scans and tests go to readScans and
+	''' readTests. Logo lines fill the file boxes; everything after cUserSectionKey is the user
+	''' additions.
+	''' </summary>
 	Private Sub ParseFile(ByRef sFileName As String)
+		Dim fp As New System.IO.StreamReader(sFileName)
+		Dim sLine, s As String
+		Dim parts() As String
+		Dim cmd() As Short
+		Dim cmdLen, printSpeed, i As Short
+		Dim logo As Integer
+		
+		printSpeed = 0
+		msTriggerHelper.bInTriggerStringCmd = False
+		thisCmdIsAScan = False
+		thisCmdIsATest = False
+		needRCGIndex = False
+		Do While fp.Peek() >= 0
+			sLine = fp.ReadLine()
+			If sLine = cUserSectionKey Then
+				tbUserCmds.Text = fp.ReadToEnd()
+			ElseIf sLine = cBaudRateKey Then
+				mnuMaxRate.Checked = True
+				lblMaxSpeed.Visible = True
+			ElseIf sLine.StartsWith("' Define trigger #") Then
+				' Legacy colour and logo suspension commands carry no item number; this comment does.
+				msTriggerHelper.logoIndex = Val(Mid(sLine, 19))
+			ElseIf sLine.StartsWith("' EOD:") Then
+				If financial_version Then fcgItem(currentFCGIndex).everyOtherDayTxt = Mid(sLine, 7) Else rcgItem(currentRCGIndex).everyOtherDayTxt = Mid(sLine, 7)
+			ElseIf UCase(VB.Left(sLine, 5)) = "[HEX]" Then
+				parts = Mid(sLine, 6).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+				cmdLen = parts.Length
+				' ParseCmdLine's tests read up to eight bytes past the position they look at, so
+				' the bytes after the command are there, as zero.
+				ReDim cmd(cmdLen + 8)
+				For i = 1 To cmdLen
+					cmd(i) = Val("&H" & parts(i - 1))
+				Next i
+				Call ParseCmdLine(cmd, cmdLen, printSpeed, sLine)
+			ElseIf (UCase(VB.Left(sLine, 6)) = "[TEXT]" Or UCase(VB.Left(sLine, 7)) = "[QUOTE]") And msTriggerHelper.bInTriggerStringCmd Then
+				' The string follows the tag and a space, and a [QUOTE] string its opening quote.
+				s = Mid(sLine, InStr(sLine, "]") + 2)
+				If UCase(VB.Left(sLine, 7)) = "[QUOTE]" Then s = Mid(s, 2)
+				s = VB.Left(s, msTriggerHelper.triggerLen)
+				logo = msTriggerHelper.logoIndex
+				Select Case msTriggerHelper.ttTriggerType
+					Case enumTriggerType.ttConditionalSurroundGraphics
+						If msTriggerHelper.bAuxTrigger Then csgItem(logo).auxTrigger = s Else csgItem(logo).trigger = s
+					Case enumTriggerType.ttLegacyColor
+						lcItem(logo).trigger = s
+					Case enumTriggerType.ttNegative
+						' The first byte is the feature mask only while delay is on; bit 7 of the count
+						' is the replace flag.
+						ntItem(logo).trigger = s
+						ntItem(logo).featureMask = msTriggerHelper.ntRecord.featureMask
+						ntItem(logo).delayMask = IIf(msTriggerHelper.ntRecord.delayMask <> 0, 1, 0)
+						ntItem(logo).bReplace = (msTriggerHelper.ntRecord.suspendCount And &H80) <> 0
+						ntItem(logo).suspendCount = msTriggerHelper.ntRecord.suspendCount And &H7F
+				End Select
+				msTriggerHelper.bInTriggerStringCmd = False
+			ElseIf UCase(VB.Left(sLine, 6)) = "[TEXT]" And thisCmdIsAScan Then
+				thisCmdIsAScan = False
+				readScans(sLine)
+			ElseIf UCase(VB.Left(sLine, 6)) = "[TEXT]" And thisCmdIsATest Then
+				thisCmdIsATest = False
+				readTests(sLine)
+			ElseIf UCase(VB.Left(sLine, 6)) = "[LOGO]" Or UCase(VB.Left(sLine, 5)) = "[BMP]" Then
+				' The logo number is hex, as ParseTextBox reads it; the file name follows after spaces.
+				s = Trim(Mid(sLine, InStr(sLine, "]") + 1))
+				logo = 0
+				i = 1
+				Do While i <= Len(s) And hexVal(Mid(s, i, 1)) >= 0
+					logo = logo * 16 + hexVal(Mid(s, i, 1))
+					i = i + 1
+				Loop
+				s = Trim(Mid(s, i))
+				Select Case logo
+					Case LEGACY_TOP
+						chkTL.CheckState = System.Windows.Forms.CheckState.Checked
+						tbTLFile.Text = s
+						topLogoRecord.printSpeed = printSpeed
+					Case LEGACY_WATERMARK, LEGACY_WATERMARKLOGO
+						chkWM.CheckState = System.Windows.Forms.CheckState.Checked
+						tbWMFile.Text = s
+					Case LEGACY_RIBBON
+						chkMM.CheckState = System.Windows.Forms.CheckState.Checked
+						tbRLFile.Text = s
+					Case BL_INDEX_MIN To BL_INDEX_MAX
+						Select Case logo - BL_INDEX_MIN
+							Case 0 : chkBL0.Checked = True : tbBLFile0.Text = s
+							Case 1 : chkBL1.Checked = True : tbBLFile1.Text = s
+							Case 2 : chkBL2.Checked = True : tbBLFile2.Text = s
+							Case 3 : chkBL3.Checked = True : tbBLFile3.Text = s
+							Case 4 : chkBL4.Checked = True : tbBLFile4.Text = s
+							Case 5 : chkBL5.Checked = True : tbBLFile5.Text = s
+							Case 6 : chkBL6.Checked = True : tbBLFile6.Text = s
+							Case 7 : chkBL7.Checked = True : tbBLFile7.Text = s
+							Case 8 : chkBL8.Checked = True : tbBLFile8.Text = s
+							Case 9 : chkBL9.Checked = True : tbBLFile9.Text = s
+						End Select
+					Case RCG_INDEX_MIN To RCG_INDEX_MAX
+						If financial_version Then fcgItem(logo).FileName = s Else rcgItem(logo).FileName = s
+						cgItem(logo).printSpeed = printSpeed
+				End Select
+			End If
+		Loop
+		fp.Close()
 	End Sub
 	
 	''' <summary>
@@ -23,7 +132,8 @@ Partial Friend Class frmMain
 		
 		printSpeed = 0
 		
-		' These markers are matched anywhere in cmdStr. Each arms a pending index read.
+		' These markers are matched anywhere in cmdStr. Each arms a pending index read. The total
+		' test marker 1F 03 16 10 stands alone; a trigger definition begins with the same bytes.
 		' upcomingRCGScanID counts how many later commands to pass over first: 1 skips one
 		' command, and 0 reads the very next one.
 		If cmdStr.indexOf("1F 03 16 32") > -1 Then
@@ -34,7 +144,7 @@ Partial Friend Class frmMain
             thisCmdIsATest = True
             needRCGIndex = True
             upcomingRCGScanID = 1
-		ElseIf cmdStr.indexOf("1F 03 16 10") > -1 Then
+		ElseIf cmdLen = 4 And cmdStr.indexOf("1F 03 16 10") > -1 Then
             thisCmdIsATest = True
             needRCGIndex = True
             upcomingRCGScanID = 0

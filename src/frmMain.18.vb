@@ -45,9 +45,8 @@ Partial Friend Class frmMain
             iSection = 1
             sKey = "NORNENIA\EasyR\Utility"
             sVal = "AXIFileDir"
-            ' Left with the full length keeps the whole name, so the value stored under AXIFileDir
-            ' is the complete file path, such as C:\Formats\shop.axi, not only its folder.
-            sPath = VB.Left(mDialog.FileName, lRet)
+            ' The folder of the file, such as C:\Formats, is remembered under AXIFileDir.
+            sPath = System.IO.Path.GetDirectoryName(mDialog.FileName)
             If Not SaveRegSettingOk(iSection, sKey, sVal, sPath) Then
                 MsgBox("Unable to save directory in Registry")
             End If

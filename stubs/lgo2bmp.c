@@ -2,7 +2,9 @@
  * Built as liblgo2bmp.so beside the program. It reads a logo file of this format:
  *   2-byte little-endian width in dots, 2-byte little-endian height in dots, then `height` rows
  *   of ceil(width / 8) bytes, most significant bit leftmost, 1 = black,
- * and writes it as a monochrome BMP. Paths are used exactly as given.
+ * and writes it as a monochrome BMP. Paths are used exactly as given. The program reads the BMP
+ * back both through Mono's path mapping (a backslash there is a folder separator) and without it
+ * (Image.FromFile takes the name literally), so a name with backslashes is written under both.
  * Returns 0 after writing bmp; non-zero for an empty name, a missing or a bad file. */
 #include <stdio.h>
 #include <stdlib.h>
@@ -11,14 +13,16 @@
 static void put16(unsigned char *p, unsigned v) { p[0] = v & 255; p[1] = (v >> 8) & 255; }
 static void put32(unsigned char *p, unsigned long v) { put16(p, v & 0xFFFF); put16(p + 2, v >> 16); }
 
+static int WriteBmp(const char *bmpFileName, const unsigned char *bits, unsigned width, unsigned height);
+
 int MakeBmpFromLgo(const char *lgoFileName, const char *bmpFileName)
 {
-    FILE *in, *out;
-    unsigned char head[4], bmp[62];
+    FILE *in;
+    unsigned char head[4];
     unsigned char *bits;
-    unsigned width, height, rowBytes, bmpRow, y;
+    unsigned width, height, rowBytes;
     long size;
-    int rc = 0;
+    int rc;
 
     if (lgoFileName == NULL || bmpFileName == NULL || *lgoFileName == 0 || *bmpFileName == 0)
         return 1;
@@ -47,11 +51,28 @@ int MakeBmpFromLgo(const char *lgoFileName, const char *bmpFileName)
     }
     fclose(in);
 
-    out = fopen(bmpFileName, "wb");
-    if (out == NULL) {
-        free(bits);
-        return 4;
+    rc = WriteBmp(bmpFileName, bits, width, height);
+    if (rc == 0 && strchr(bmpFileName, '\\') != NULL) {
+        char *mapped = strdup(bmpFileName), *p;
+        for (p = mapped; *p; p++)
+            if (*p == '\\')
+                *p = '/';
+        rc = WriteBmp(mapped, bits, width, height);
+        free(mapped);
     }
+    free(bits);
+    return rc;
+}
+
+static int WriteBmp(const char *bmpFileName, const unsigned char *bits, unsigned width, unsigned height)
+{
+    FILE *out;
+    unsigned char bmp[62];
+    unsigned rowBytes = (width + 7) / 8, bmpRow, y;
+
+    out = fopen(bmpFileName, "wb");
+    if (out == NULL)
+        return 4;
     bmpRow = (rowBytes + 3) & ~3u;
     memset(bmp, 0, sizeof bmp);
     bmp[0] = 'B';
@@ -75,8 +96,5 @@ int MakeBmpFromLgo(const char *lgoFileName, const char *bmpFileName)
         fwrite(bits + (size_t)y * rowBytes, 1, rowBytes, out);
         fwrite(pad, 1, bmpRow - rowBytes, out);
     }
-    if (fclose(out) != 0)
-        rc = 4;
-    free(bits);
-    return rc;
+    return fclose(out) == 0 ? 0 : 4;
 }

@@ -32,6 +32,16 @@ Friend Module ProgramHost
         Return mMain
     End Function
 
+    ''' <summary>Ends the program if it runs and starts it again.</summary>
+    Friend Function Restart() As frmMain
+        If mUiThread IsNot Nothing AndAlso mUiThread.IsAlive Then
+            Run(Sub() Application.Exit())
+            mUiThread.Join()
+        End If
+        Start()
+        Return mMain
+    End Function
+
     ''' <summary>Whether the program's own start thread has ended, as the process would.</summary>
     Friend Function Ended(ByVal seconds As Integer) As Boolean
         Return mUiThread.Join(seconds * 1000)
@@ -44,6 +54,15 @@ Friend Module ProgramHost
             Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", mRegistry)
         End If
         mMain = Nothing
+        ' A new process starts with no forms; after an earlier run in this one ended, its
+        ' disposed default forms are let go the same way.
+        If mUiThread IsNot Nothing Then
+            frmNewSplash.DefInstance = Nothing
+            frmMain.DefInstance = Nothing
+            frmReceiptPreview.DefInstance = Nothing
+            frmCSG.DefInstance = Nothing
+            If formDateTimeFormat.IsDisposed Then formDateTimeFormat = New frmDateTimeFormat
+        End If
         mUiThread = New Thread(AddressOf frmNewSplash.Main)
         mUiThread.SetApartmentState(ApartmentState.STA)
         mUiThread.IsBackground = True

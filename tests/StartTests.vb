@@ -7,7 +7,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub TheProgramStartsToItsMainWindowAndReceiptPreview()
-        Dim main As frmMain = ProgramHost.Main()
+        Dim main As frmMain = ProgramHost.Restart()
 
         Assert.True(ProgramHost.Run(Function() main.Visible AndAlso main.TabControl1.TabPages.Count = 2))
         Assert.True(ProgramHost.Run(Function() frmReceiptPreview.DefInstance.Visible AndAlso frmReceiptPreview.DefInstance.PictureBox4.Image IsNot Nothing))
