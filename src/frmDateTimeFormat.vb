@@ -81,10 +81,11 @@ Friend Class frmDateTimeFormat
 	End Sub
 
 	''' <summary>
-	''' Closing only hides the window, so the one instance can be shown again.
+	''' Closing the window, by its user or by code, only hides it, so the one instance can be shown
+	''' again. Ending the program still closes it.
 	''' </summary>
 	Private Sub frmDateTimeFormat_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-		If eventArgs.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+		If eventArgs.CloseReason = System.Windows.Forms.CloseReason.UserClosing Or eventArgs.CloseReason = System.Windows.Forms.CloseReason.None Then
 			eventArgs.Cancel = True
 			Me.Hide()
 		End If
