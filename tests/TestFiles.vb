@@ -34,4 +34,14 @@ Friend Module TestFiles
         Return file
     End Function
 
+    ''' <summary>What the download utility stand-in last sent to its printer file.</summary>
+    Friend Function PrinterOutput() As String
+        Return File.ReadAllText(Path.Combine(ProgramHost.ProgramFolder, "printer.out"))
+    End Function
+
+    ''' <summary>The status file of the last download.</summary>
+    Friend Function StatusLines() As String()
+        Return File.ReadAllLines(Path.Combine(ProgramHost.ProgramFolder, "ReceiptWare_DL_Stat.txt"))
+    End Function
+
 End Module
