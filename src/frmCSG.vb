@@ -105,7 +105,30 @@ Friend Class frmCSG
 
     End Sub
 
+    ''' <summary>
+    ''' Fills tbRcpt with a sample receipt for the current item: a few lines, the trigger on a line
+    ''' of its own and the aux trigger, when set, on the next, as many data lines as the data
+    ''' surround area is high, then the end of the receipt. Each line ends in a line feed. A
+    ''' receipt text file opened in this window is the sample itself and is kept as it is.
+    ''' </summary>
     Public Sub MakeSampleReceipt()
+        Dim index As Short
+        Dim i As Short
+        Dim s As String
+
+        If mTxtFileName <> "" Then Exit Sub
+
+        index = Val(frmMain.DefInstance.tbCSGIndex.Text)
+        s = "     SAMPLE RECEIPT" & vbLf & vbLf
+        s = s & "Bananas         1.29" & vbLf
+        s = s & "Milk            2.49" & vbLf
+        If csgItem(index).trigger <> "" Then s = s & csgItem(index).trigger & vbLf
+        If csgItem(index).auxTrigger <> "" Then s = s & csgItem(index).auxTrigger & vbLf
+        For i = 1 To csgItem(index).dsaBox.height
+            s = s & "Data line " & i & vbLf
+        Next i
+        s = s & vbLf & "     THANK YOU" & vbLf
+        tbRcpt.Text = s
     End Sub
 
     Private Sub frmCSG_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -853,6 +876,7 @@ RESPONSE_EXIT:
         Dim t4 As Double
         Dim t As Short
 
+        g = CreateGraphics()
         index = Val(frmMain.DefInstance.tbCSGIndex.Text)
 
         For t = -25 To 25
@@ -1271,11 +1295,10 @@ FUNCTION_END:
         ' Keys.Shift, Control and Alt are &H10000, &H20000 and &H40000, so this gives the VB6
         ' shift mask 1, 2 and 4, combined.
         Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        ' The pointer position is in twips, as a VB6 mouse handler received it. All hit tests and
-        ' snapping below use these values.
-        Dim x1 As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim y1 As Single = VB6.PixelsToTwipsY(eventArgs.Y)
-        Dim graphics1 As Graphics
+        ' The pointer position is in pixels, as the edges it is tested against and snapped to.
+        Dim x1 As Single = eventArgs.X
+        Dim y1 As Single = eventArgs.Y
+        Dim graphics1 As Graphics = CreateGraphics()
 
         Dim i As Object
         Dim T2 As Short
@@ -1304,7 +1327,7 @@ FUNCTION_END:
             End If
             ' Only pointer positions inside the receipt width, below the "After" label and at
             ' least two rows above the bottom of the form are acted on.
-            If x1 < 0 Or x1 > colWid * mCharsPerLine Or y1 < mCSG_AFTER_OFFSET Or y1 > VB6.PixelsToTwipsY(DefInstance.Height) - (2 * colHgt) Then
+            If x1 < 0 Or x1 > colWid * mCharsPerLine Or y1 < mCSG_AFTER_OFFSET Or y1 > DefInstance.Height - (2 * colHgt) Then
                 Exit Sub
             End If
 
@@ -1331,7 +1354,7 @@ FUNCTION_END:
                 ' pointer.
                 If csgItem(i).mode = 3 Or csgItem(i).mode = 4 Then
                     xCSGT1 = 0
-                    xCSGT2 = mCharsPerLine * colWid
+                    xCSGT2 = mCharsPerLine * colWid / 1.57
                 Else
                     ' Whichever vertical edge is nearer the pointer is the one that moves.
                     If Math.Abs(x1 - xCSGT1) < Math.Abs(x1 - xCSGT2) Then
@@ -1350,10 +1373,11 @@ FUNCTION_END:
 
             'Update the CSG control variables in the main form
             mbSkipRecursiveRedraw = True
-            ' Pixel edges are written back as character units. With colWid 8, edges at 40 and 120
-            ' give start 5 and width 10.
-            frmMain.DefInstance.tbTStart.Text = VB6.Format(xCSGT1 \ colWid)
-            frmMain.DefInstance.tbTWidth.Text = VB6.Format((xCSGT2 - xCSGT1) \ colWid)
+            ' Pixel edges are written back as character units, on the scale the boxes are drawn at
+            ' (colWid / 1.57 per column). With colWid 8, edges at 51 and 102 give start 10 and
+            ' width 10.
+            frmMain.DefInstance.tbTStart.Text = VB6.Format(CInt(xCSGT1 * 1.57 / colWid))
+            frmMain.DefInstance.tbTWidth.Text = VB6.Format(CInt((xCSGT2 - xCSGT1) * 1.57 / colWid))
             frmMain.DefInstance.tbTHeight.Text = VB6.Format((yCSGT2 - yCSGT1) \ colHgt)
             mbSkipRecursiveRedraw = False
 
@@ -1387,7 +1411,7 @@ FUNCTION_END:
             t1 = colHgt * ((y1 + (colHgt / 2)) \ colHgt)
             If Me.Cursor.Equals(System.Windows.Forms.Cursors.SizeNS) And (yCSGG1 = t1 Or yCSGG2 = t1) Then Exit Sub
 
-            If x1 < 0 Or x1 > colWid * mCharsPerLine Or y1 < mCSG_AFTER_OFFSET Or y1 > VB6.PixelsToTwipsY(DefInstance.Height) - 2 * colHgt Then Exit Sub
+            If x1 < 0 Or x1 > colWid * mCharsPerLine Or y1 < mCSG_AFTER_OFFSET Or y1 > DefInstance.Height - 2 * colHgt Then Exit Sub
 
             savedColor = System.Drawing.ColorTranslator.ToOle(Me.ForeColor)
             Me.ForeColor = Me.BackColor
@@ -1415,8 +1439,8 @@ FUNCTION_END:
 
             'Update the CSG control variables in the main form
             mbSkipRecursiveRedraw = True
-            frmMain.DefInstance.tbGStart.Text = VB6.Format(xCSGG1 \ colWid)
-            frmMain.DefInstance.tbGWidth.Text = VB6.Format((xCSGG2 - xCSGG1) \ colWid)
+            frmMain.DefInstance.tbGStart.Text = VB6.Format(CInt(xCSGG1 * 1.57 / colWid))
+            frmMain.DefInstance.tbGWidth.Text = VB6.Format(CInt((xCSGG2 - xCSGG1) * 1.57 / colWid))
             frmMain.DefInstance.tbGHeight.Text = VB6.Format((yCSGG2 - yCSGG1) \ colHgt)
             mbSkipRecursiveRedraw = False
             savedColor = System.Drawing.ColorTranslator.ToOle(Me.ForeColor)
@@ -1623,6 +1647,10 @@ IsTrigInLine_Err:
     Public Sub mnuFileNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileNew.Click
         DefInstance.Text = FORM_CAPTION & " []"
         tbRcpt.Text = ""
+    End Sub
+
+    Public Sub mnuFileExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileExit.Click
+        Me.Close()
     End Sub
 
     Public Sub mnuFileSave_Popup(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileSave.Popup

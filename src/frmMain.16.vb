@@ -334,6 +334,7 @@ ContinueLoading:
 				For	Each m In ctx.MenuItems
 					ctx.MenuItems.Add(m.CloneMenu)
 				Next m
+				ctx.MenuItems.Add("Print", AddressOf mnuPrintRLPopupPrint_Click)
 				Me.ContextMenu = ctx
 			End If
 		End If
@@ -353,6 +354,7 @@ ContinueLoading:
 				For	Each m In ctx.MenuItems
 					ctx.MenuItems.Add(m.CloneMenu)
 				Next m
+				ctx.MenuItems.Add("Print", AddressOf mnuPrintPopupPrint_Click)
 				Me.ContextMenu = ctx
 			End If
 		End If
@@ -372,6 +374,7 @@ ContinueLoading:
 				For	Each m In ctx.MenuItems
 					ctx.MenuItems.Add(m.CloneMenu)
 				Next m
+				ctx.MenuItems.Add("Print", AddressOf mnuPrintWMPopupPrint_Click)
 				Me.ContextMenu = ctx
 			End If
 		End If
