@@ -674,6 +674,91 @@ ErrorHandler:
     MsgBox("There was an error configuring the Conduit:" & vbCrLf & VB6.Format(Err.Number, "") & ": " & Err.Description, MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
   End Sub
 
+  ''' <summary>
+  ''' Step 3 of the PC package: writes the saved receipt format into the chosen folder with the
+  ''' folders taken out of its file names, and copies every file it references beside it.
+  ''' </summary>
+  Private Sub cmdPrepareDL_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPrepareDL.Click
+    Dim i As Short
+    Dim sFile As String
+
+    On Error GoTo ErrorHandler
+
+    If mbNotSaved Then
+      MsgBox("Please save receipt format file before proceeding.")
+      Exit Sub
+    End If
+    If mAXIFile = "" Then
+      MsgBox("Please Open receipt format file before proceeding.")
+      Exit Sub
+    End If
+    If tbRecFileDir.Text = "" Then
+      MsgBox("You must first complete previous steps.", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
+      Exit Sub
+    End If
+
+    If Not StripPathsFromAXIFile(mAXIFile, Path.Combine(tbRecFileDir.Text, Path.GetFileName(mAXIFile))) Then
+      MsgBox("The receipt format file names a logo number over 255.", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
+      Exit Sub
+    End If
+
+    ' The list holds the files the format references, user additions included, and a
+    ' placeholder for each logo not chosen.
+    ParseTextBox()
+    For i = 0 To lbFileRef.Items.Count - 1
+      sFile = lbFileRef.Items(i)
+      If File.Exists(sFile) Then FileCopy(sFile, Path.Combine(tbRecFileDir.Text, Path.GetFileName(sFile)))
+    Next i
+
+    MsgBox("All receipt format files are in " & tbRecFileDir.Text & ".", MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxHelp, "")
+    Exit Sub
+
+ErrorHandler:
+    MsgBox("Error generating the output files: " & Err.Number & " " & Err.Description, MsgBoxStyle.Exclamation)
+  End Sub
+
+  ''' <summary>
+  ''' Step 3 of the PDA package: the download utility prepares the saved receipt format as the
+  ''' PDA-ready file named in step 2.
+  ''' </summary>
+  Private Sub cmdPrepareBE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPrepareBE.Click
+    On Error GoTo ErrorHandler
+
+    If mbNotSaved Then
+      MsgBox("Please save receipt format file before proceeding.")
+      Exit Sub
+    End If
+    If mAXIFile = "" Then
+      MsgBox("Please Open receipt format file before proceeding.")
+      Exit Sub
+    End If
+    If tbBEFile.Text = "" Then
+      MsgBox("You must first complete previous steps.", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
+      Exit Sub
+    End If
+
+    If ConfigurePosDL(ID_PDA_PREP, mAXIFile) = False Then Exit Sub
+
+    Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+    ' True starts the utility; the loop then waits, as Try Download does, until it has ended.
+    If FindPcDownloadUtility(True) Then
+      While IsItRunning("posdl")
+        Timer1.Enabled = True
+        Do While Timer1.Enabled = True
+          System.Windows.Forms.Application.DoEvents()
+        Loop
+      End While
+    End If
+    Me.Cursor = System.Windows.Forms.Cursors.Default
+
+    DLStatusOK(False)
+    Exit Sub
+
+ErrorHandler:
+    Me.Cursor = System.Windows.Forms.Cursors.Default
+    MsgBox("Internal PDA File Error: " & Err.Number & " " & Err.Description, MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
+  End Sub
+
   Private Sub cmdClearUser_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdClearUser.Click
     tbUserCmds.Text = ""
     mbNotSaved = True

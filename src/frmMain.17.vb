@@ -28,6 +28,7 @@ Partial Friend Class frmMain
 			sLine = fp.ReadLine()
 			If sLine = cUserSectionKey Then
 				tbUserCmds.Text = fp.ReadToEnd()
+				mbUserAdditionsChanged = False
 			ElseIf sLine = cBaudRateKey Then
 				mnuMaxRate.Checked = True
 				lblMaxSpeed.Visible = True
@@ -576,10 +577,10 @@ Partial Friend Class frmMain
 			Do 
 				s = Mid(tbUserCmds.Text, m, 1)
 				m = m + 1
-				If m > stringLength Then Exit Function
-				' A line ends at CR or LF. CRLF therefore yields an extra empty line, which is
-				' skipped.
-				If s <> vbCr And s <> vbLf Then t = t & s Else Exit Do
+				If m > stringLength + 2 Then Exit Function
+				' A line ends at CR, LF or the end of the text. CRLF therefore yields an extra
+				' empty line, which is skipped.
+				If s <> vbCr And s <> vbLf And s <> "" Then t = t & s Else Exit Do
 			Loop 
 			If t = "" Then GoTo ParseString_NEXT
 			

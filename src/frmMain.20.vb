@@ -12,7 +12,7 @@ Partial Friend Class frmMain
 		
 		' Tabs are matched by caption text, not index. Renaming a tab caption silently disables
 		' its leave or enter handling here.
-		If SSTab1.TabPages(lastTab).Text = "User Additions" Then
+		If SSTab1.TabPages(lastTab).Text = "6. User Additions" Then
 			' Parsing runs only when the user text has changed, and only on leaving that tab, so
 			' edits are not parsed keystroke by keystroke.
 			If mbUserAdditionsChanged Then

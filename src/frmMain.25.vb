@@ -130,9 +130,8 @@ SkipOutOfRangeLines:
 	End Function
 	
 	''' <summary>
-	''' Returns the text after the last backslash, or the whole string if there is none. For example
-	''' "C:\a\b.lgo" gives "b.lgo", and "C:\a\" gives "". Forward slashes are not treated as
-	''' separators.
+	''' Returns the text after the last backslash or slash, or the whole string if there is none.
+	''' For example "C:\a\b.lgo" gives "b.lgo", "/a/b.lgo" gives "b.lgo", and "C:\a\" gives "".
 	''' </summary>
 	Private Function StripPath(ByRef s As String) As String
 		
@@ -143,7 +142,7 @@ SkipOutOfRangeLines:
 		
 		count = Len(s)
 		For tmpM5 = count To 1 Step -1
-			If VB.Mid(s, tmpM5, 1) = "\" Then
+			If VB.Mid(s, tmpM5, 1) = "\" Or VB.Mid(s, tmpM5, 1) = "/" Then
 				char1 = VB.Mid(s, tmpM5 + 1)
 				Exit For
 			End If
