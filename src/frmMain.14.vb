@@ -75,7 +75,7 @@ Partial Friend Class frmMain
       ' The form is marked unsaved only after a file with the right extension is chosen.
       mbNotSaved = True
 
-      LgoDirLen = Len(fdlg.FileName)
+      LgoDirLen = Len(fdlg.FileName) - Len(Path.GetFileName(fdlg.FileName))
       section = 1
       subkey = "NORNENIA\EasyR\Utility"
 
@@ -96,7 +96,21 @@ ErrorHandler:
     Exit Sub
   End Sub
 
+  ''' <summary>
+  ''' Starts the logo utility, LogoEZ, the Bitmap Conversion Tool. It is installed beside the
+  ''' program, as the download utility is; the user is told when it is missing.
+  ''' </summary>
   Private Sub LaunchLogoEZ()
+    Dim fso As Object
+    Dim sTargPath As String
+
+    fso = CreateObject("Scripting.FileSystemObject")
+    sTargPath = VB6.GetPath() & "\LogoEZ.exe"
+    If Not fso.FileExists(sTargPath) Then
+      MsgBox("Missing Logo Utility" & vbCrLf & "LogoEZ must be in same directory as ReceiptWare", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
+    Else
+      Shell(sTargPath, AppWinStyle.NormalFocus)
+    End If
   End Sub
 
   Private Sub btnConvertLogo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnConvertLogo.Click

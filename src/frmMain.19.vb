@@ -377,6 +377,7 @@ CheckCSGTrig1Error:
 		mbNotSaved = True
 		' The label shows the current shade value as plain number text.
 		lbShadeVal.Text = CStr(trackbarWMShadeVal.Value)
+		frmReceiptPreview.DefInstance.Form_Reload_Preview()
 	End Sub
 	
     ''' <summary>

@@ -252,8 +252,8 @@ SkipOutOfRangeLines:
         End If
 
         ' Only a return of 0 shows the image. Any other result leaves the box hidden and empty.
-        If 0 = MakeBmpFromLgo(lgoFile, appPath & tmpFile) Then
-            imBL1.Image = Image.FromFile(appPath & tmpFile)
+        If 0 = MakeBmpFromLgo(lgoFile, appPath & "\" & tmpFile) Then
+            imBL1.Image = Image.FromFile(appPath & "\" & tmpFile)
             imBL1.Height = VB6.TwipsToPixelsY(Y)
             imBL1.Width = VB6.TwipsToPixelsX(X)
 
@@ -313,6 +313,7 @@ NoLogoEzOnTabThree:
 		' their image.
 		If tbTLFile.Text <> "" Then
 			frmReceiptPreview.DefInstance.Form_Reload_Preview()
+			ShowImageByFile(imTL, tbTLFile.Text, 2145, 765, "imTL.bmp")
 			imTL.Visible = True
 		Else
 			imTL.Visible = False
@@ -327,6 +328,7 @@ NoLogoEzOnTabThree:
 		
 		If tbWMFile.Text <> "" Then
 			frmReceiptPreview.DefInstance.Form_Reload_Preview()
+			ShowImageByFile(imWM, tbWMFile.Text, 2265, 780, "imWM.bmp")
 			imWM.Visible = True
 		Else
 			imWM.Visible = False
@@ -341,6 +343,7 @@ NoLogoEzOnTabThree:
 		
 		If tbRLFile.Text <> "" Then
 			frmReceiptPreview.DefInstance.Form_Reload_Preview()
+			ShowImageByFile(imRL, tbRLFile.Text, 2145, 765, "imRL.bmp")
 			imRL.Visible = True
 		Else
 			imRL.Visible = False
@@ -413,6 +416,7 @@ NoLogoEzOnTabThree:
 		UpdateFileReferenceList()
 		mbNotSaved = True
 		frmReceiptPreview.DefInstance.Form_Reload_Preview()
+		ShowImageByFile(imBL0, tbBLFile0.Text, 1950, 720, "imBL0.bmp")
 		imBL0.Visible = True
 		
 	End Sub
@@ -422,6 +426,7 @@ NoLogoEzOnTabThree:
 		UpdateFileReferenceList()
 		mbNotSaved = True
 		frmReceiptPreview.DefInstance.Form_Reload_Preview()
+		ShowImageByFile(imBL1, tbBLFile1.Text, 1950, 720, "imBL1.bmp")
 		imBL1.Visible = True
 		
 	End Sub
@@ -431,6 +436,7 @@ NoLogoEzOnTabThree:
 		UpdateFileReferenceList()
 		mbNotSaved = True
 		frmReceiptPreview.DefInstance.Form_Reload_Preview()
+		ShowImageByFile(imBL2, tbBLFile2.Text, 1950, 720, "imBL2.bmp")
 		imBL2.Visible = True
 		
 	End Sub
@@ -440,6 +446,7 @@ NoLogoEzOnTabThree:
 		UpdateFileReferenceList()
 		mbNotSaved = True
 		frmReceiptPreview.DefInstance.Form_Reload_Preview()
+		ShowImageByFile(imBL3, tbBLFile3.Text, 1950, 720, "imBL3.bmp")
 		imBL3.Visible = True
 		
 	End Sub
@@ -449,6 +456,7 @@ NoLogoEzOnTabThree:
 		UpdateFileReferenceList()
 		mbNotSaved = True
 		frmReceiptPreview.DefInstance.Form_Reload_Preview()
+		ShowImageByFile(imBL4, tbBLFile4.Text, 1950, 720, "imBL4.bmp")
 		imBL4.Visible = True
 		
 	End Sub
@@ -458,6 +466,7 @@ NoLogoEzOnTabThree:
 		UpdateFileReferenceList()
 		mbNotSaved = True
 		frmReceiptPreview.DefInstance.Form_Reload_Preview()
+		ShowImageByFile(imBL5, tbBLFile5.Text, 1950, 720, "imBL5.bmp")
 		imBL5.Visible = True
 		
 	End Sub
@@ -467,6 +476,7 @@ NoLogoEzOnTabThree:
 		UpdateFileReferenceList()
 		mbNotSaved = True
 		frmReceiptPreview.DefInstance.Form_Reload_Preview()
+		ShowImageByFile(imBL6, tbBLFile6.Text, 1950, 720, "imBL6.bmp")
 		imBL6.Visible = True
 		
 	End Sub
@@ -476,6 +486,7 @@ NoLogoEzOnTabThree:
 		UpdateFileReferenceList()
 		mbNotSaved = True
 		frmReceiptPreview.DefInstance.Form_Reload_Preview()
+		ShowImageByFile(imBL7, tbBLFile7.Text, 1950, 720, "imBL7.bmp")
 		imBL7.Visible = True
 		
 	End Sub
@@ -485,6 +496,7 @@ NoLogoEzOnTabThree:
 		UpdateFileReferenceList()
 		mbNotSaved = True
 		frmReceiptPreview.DefInstance.Form_Reload_Preview()
+		ShowImageByFile(imBL8, tbBLFile8.Text, 1950, 720, "imBL8.bmp")
 		imBL8.Visible = True
 		
 	End Sub
@@ -494,6 +506,7 @@ NoLogoEzOnTabThree:
 		UpdateFileReferenceList()
 		mbNotSaved = True
 		frmReceiptPreview.DefInstance.Form_Reload_Preview()
+		ShowImageByFile(imBL9, tbBLFile9.Text, 1950, 720, "imBL9.bmp")
 		imBL9.Visible = True
 		
 	End Sub

@@ -237,7 +237,7 @@ Friend Class frmReceiptPreview
             PictureBox13.Visible = False
         End If
 
-        If frmMain.DefInstance.tbBLFile.Text <> "" Then
+        If frmMain.DefInstance.tbBLFile9.Text <> "" Then
             Call Add_Top_Bottom_Logos(PictureBox14, frmMain.DefInstance.tbBLFile9.Text, 3384S, 1464S, "BL9.bmp")
             PictureBox14.Visible = True
         Else
@@ -491,7 +491,7 @@ Friend Class frmReceiptPreview
         If frmMain.DefInstance.tbBLFile8.Text <> "" Then
             Me.PictureBox13.Location = New System.Drawing.Point(CInt((Me.ClientSize.Width - Me.PictureBox13.Width) / 2 - 10), PictureBox12.Location.Y + Me.PictureBox12.Height)
         End If
-        If frmMain.DefInstance.tbBLFile.Text <> "" Then
+        If frmMain.DefInstance.tbBLFile9.Text <> "" Then
             Me.PictureBox14.Location = New System.Drawing.Point(CInt((Me.ClientSize.Width - Me.PictureBox14.Width) / 2 - 10), PictureBox13.Location.Y + Me.PictureBox13.Height)
         End If
 
@@ -545,9 +545,11 @@ Friend Class frmReceiptPreview
         Dim remapTable As ColorMap() = {colorMap}
 
         imageAttributes.SetRemapTable(remapTable, ColorAdjustType.Bitmap)
-        ' Each channel, alpha included, is scaled to 30%. An opaque pixel ends with alpha 76 (255
-        ' × 0.3 = 76.5), which keeps the watermark faint.
-        Dim colorMatrixElements As Single()() = {New Single() {0.3F, 0, 0, 0, 0}, New Single() {0, 0.3F, 0, 0, 0}, New Single() {0, 0, 0.3F, 0, 0}, New Single() {0, 0, 0, 0.3F, 0}, New Single() {0, 0, 0, 0, 0.3F}}
+        ' Each channel, alpha included, is scaled by the shade the track bar sets, from Dark (0) to
+        ' Light (100). At its usual 70 an opaque pixel ends with alpha 76 (255 × 0.3 = 76.5),
+        ' which keeps the watermark faint.
+        Dim shade As Single = (100 - frmMain.DefInstance.trackbarWMShadeVal.Value) / 100
+        Dim colorMatrixElements As Single()() = {New Single() {shade, 0, 0, 0, 0}, New Single() {0, shade, 0, 0, 0}, New Single() {0, 0, shade, 0, 0}, New Single() {0, 0, 0, shade, 0}, New Single() {0, 0, 0, 0, shade}}
 
         Dim colorMatrix As New ColorMatrix(colorMatrixElements)
         imageAttributes.SetColorMatrix( _

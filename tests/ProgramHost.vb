@@ -101,24 +101,26 @@ Friend Module ProgramHost
     Friend Function Run(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
         Dim messages As New List(Of String)
         Dim before As List(Of Form) = OpenForms()
+        Dim answered As New HashSet(Of Form)
         Dim result As IAsyncResult = mMain.BeginInvoke(action)
         Dim deadline As Date = Now.AddSeconds(90)
         Do Until result.IsCompleted
-            Dim dialog As Form = OpenForms().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not before.Contains(f))
+            Dim dialog As Form = OpenForms().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not before.Contains(f) AndAlso Not answered.Contains(f))
             If dialog IsNot Nothing Then
+                answered.Add(dialog)
                 Thread.Sleep(100)
-                mMain.Invoke(Sub()
-                                 If Not dialog.Visible Then Return
-                                 Dim text As String = MessageText(dialog)
-                                 If text IsNot Nothing Then messages.Add(text)
-                                 If answer IsNot Nothing Then
-                                     answer(dialog)
-                                 ElseIf text IsNot Nothing Then
-                                     Click(dialog, Nothing)
-                                 Else
-                                     dialog.Close()
-                                 End If
-                             End Sub)
+                ' Answered without waiting, so a window the answer opens in turn is answered too.
+                mMain.BeginInvoke(New Action(Sub()
+                                                 Dim text As String = MessageText(dialog)
+                                                 If text IsNot Nothing Then SyncLock messages : messages.Add(text) : End SyncLock
+                                                 If answer IsNot Nothing Then
+                                                     answer(dialog)
+                                                 ElseIf text IsNot Nothing Then
+                                                     Click(dialog, Nothing)
+                                                 Else
+                                                     dialog.Close()
+                                                 End If
+                                             End Sub))
             End If
             If Now > deadline Then Throw New TimeoutException("the program did not come back")
             Thread.Sleep(50)

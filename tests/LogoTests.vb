@@ -1,0 +1,187 @@
+Option Strict Off
+Option Explicit On
+Imports System.Drawing
+Imports System.IO
+Imports System.Linq
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Microsoft.VisualBasic.Compatibility.VB6.Support
+Imports Xunit
+
+''' <summary>The logo tabs and their previews, the Bitmap Conversion Tool, the option dialogs and Help.</summary>
+Public Class LogoTests
+
+    Private Shared Function NewFormat(ByVal main As frmMain) As String
+        Dim folder As String = NewFolder()
+        ProgramHost.Run(Sub() main.mnuFileNew_Click(Nothing, Nothing), ProgramHost.ChooseFile(Path.Combine(folder, "before.axi")))
+        ProgramHost.Run(Sub()
+                            main.TabControl2.SelectedIndex = 0
+                            main.TabControl1.SelectedIndex = 0
+                        End Sub)
+        Return folder
+    End Function
+
+    <Fact>
+    Public Sub ALogoChosenIsShownAtTheSizeItsDimensionsGiveAndAnotherKindIsRefused()
+        Dim main As frmMain = ProgramHost.Main()
+        Dim folder As String = NewFormat(main)
+        Dim logo As String = MakeLogo(folder, "wide.lgo", 100, 25)
+        ProgramHost.Run(Sub() main.chkTL.CheckState = CheckState.Checked)
+
+        ProgramHost.Run(Sub() main.cmdGetTLFile.PerformClick(), ProgramHost.ChooseFile(logo))
+
+        Assert.Equal(logo, ProgramHost.Run(Function() main.tbTLFile.Text))
+        Assert.Equal(New Size(100, 25), ProgramHost.Run(Function() main.imTL.Image.Size))
+        ' 2145 x 765 twips, narrowed to the logo's shape: its height is a quarter of the width
+        Assert.Equal(New Size(CInt(TwipsToPixelsX(2145)), CInt(TwipsToPixelsY(2145 * 0.25))), ProgramHost.Run(Function() main.imTL.Size))
+        Assert.Equal(folder & Path.DirectorySeparatorChar, GetRegSetting(1, "NORNENIA\EasyR\Utility", "TopLogoDir"))
+
+        System.IO.File.WriteAllText(Path.Combine(folder, "picture.bmp"), "")
+        Dim messages As List(Of String) = ProgramHost.Run(Sub() main.cmdGetTLFile.PerformClick(), ProgramHost.ChooseFile(Path.Combine(folder, "picture.bmp")))
+        Assert.Equal({"Illegal file type.  You must use an LGO file created by the Logo Utility."}, messages)
+        Assert.Equal(logo, ProgramHost.Run(Function() main.tbTLFile.Text))
+    End Sub
+
+    <Fact>
+    Public Sub TheReceiptPreviewShowsTheTopLogoAndTheWatermarkAtTheTrackBarShade()
+        Dim main As frmMain = ProgramHost.Main()
+        Dim folder As String = NewFormat(main)
+        Dim top As String = MakeLogo(folder, "top.lgo", 120, 30), mark As String = MakeLogo(folder, "mark.lgo", 80, 40)
+        ' the left half of the watermark is black; this is a point inside its first copy
+        Dim inside As New Point((520 - 80) \ 2 + 20, 50 + 20)
+        Dim shadeAt As Func(Of Integer, Single) = Function(shade) ProgramHost.Run(Function()
+                                                                                     main.trackbarWMShadeVal.Value = shade
+                                                                                     GetType(TrackBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.trackbarWMShadeVal, {EventArgs.Empty})
+                                                                                     Return CType(frmReceiptPreview.DefInstance.PictureBox4.Image, Bitmap).GetPixel(inside.X, inside.Y).GetBrightness()
+                                                                                 End Function)
+        ProgramHost.Run(Sub()
+                            main.chkTL.CheckState = CheckState.Checked : main.tbTLFile.Text = top
+                            main.chkWM.CheckState = CheckState.Checked : main.tbWMFile.Text = mark
+                        End Sub)
+
+        Assert.Equal(New Size(120, 30), ProgramHost.Run(Function() frmReceiptPreview.DefInstance.PictureBox1.Image.Size))
+        Assert.True(ProgramHost.Run(Function() frmReceiptPreview.DefInstance.PictureBox1.Visible))
+        Dim light As Single = shadeAt(90), dark As Single = shadeAt(20)
+        Assert.True(light < 1 And dark < light)
+    End Sub
+
+    <Fact>
+    Public Sub TextAttributeCheckBoxesResizeTheirPictures()
+        Dim main As frmMain = ProgramHost.Main()
+        NewFormat(main)
+        Dim size As Func(Of PictureBox, Size) = Function(p) ProgramHost.Run(Function() p.Size)
+        ProgramHost.Run(Sub() main.chkDblHigh(0).CheckState = CheckState.Checked)
+        Assert.Equal(New Size(102, 38), size(main.imFrom(0)))
+        ProgramHost.Run(Sub() main.chkCompressed(0).CheckState = CheckState.Checked)
+        Assert.Equal(New Size(CInt(TwipsToPixelsX(PixelsToTwipsX(102) * 0.7)), 38), size(main.imFrom(0)))
+        ' double wide replaces the compressed width
+        ProgramHost.Run(Sub() main.chkDblWide(0).CheckState = CheckState.Checked)
+        Assert.Equal(New Size(CInt(TwipsToPixelsX(PixelsToTwipsX(102) * 1.7)), 38), size(main.imFrom(0)))
+        ProgramHost.Run(Sub() main.chkDblHighSub(1).CheckState = CheckState.Checked)
+        Assert.Equal(New Size(102, 38), size(main.imTo(1)))
+    End Sub
+
+    <Fact>
+    Public Sub TheAdvancedDialogAppliesLogoParametersWithinTheLimitsAndTheFileHoldsThem()
+        Dim main As frmMain = ProgramHost.Main()
+        Dim folder As String = NewFormat(main)
+        ProgramHost.Run(Sub()
+                            main.chkTL.CheckState = CheckState.Checked : main.tbTLFile.Text = MakeLogo(folder, "top.lgo", 16, 4)
+                            frmLCOptions.DefInstance.Show()
+                            frmLCOptions.DefInstance.tbParamTLs.Text = "30"
+                            frmLCOptions.DefInstance.tbParamTLp.Text = "40"
+                        End Sub)
+        Assert.Empty(ProgramHost.Run(Sub() frmLCOptions.DefInstance.cmdApply.PerformClick()))
+        Assert.Equal({30, 40}, {topLogoRecord.s, topLogoRecord.p})
+
+        ProgramHost.Run(Sub() frmLCOptions.DefInstance.tbParamTLs.Text = CStr(TL_PARAM_S_MAX + 1))
+        Dim messages As List(Of String) = ProgramHost.Run(Sub() frmLCOptions.DefInstance.cmdApply.PerformClick())
+        Assert.Contains("The allowed range is: -99-154.", Assert.Single(messages))
+        Assert.Equal(30, topLogoRecord.s)
+        Assert.Equal("30", ProgramHost.Run(Function() frmLCOptions.DefInstance.tbParamTLs.Text))
+        ProgramHost.Run(Sub() frmLCOptions.DefInstance.cmdTLDefaults.PerformClick())
+        Assert.Equal("50 48", ProgramHost.Run(Function() frmLCOptions.DefInstance.tbParamTLs.Text & " " & frmLCOptions.DefInstance.tbParamTLp.Text))
+        ProgramHost.Run(Sub() frmLCOptions.DefInstance.cmdCancel.PerformClick())
+
+        ProgramHost.Run(Sub() main.mnuFileSaveAs_Click(Nothing, Nothing), ProgramHost.ChooseFile(Path.Combine(folder, "params.axi")))
+        Assert.Contains("[HEX] 1F 03 16 01 82 28", System.IO.File.ReadAllLines(Path.Combine(folder, "params.axi")))
+    End Sub
+
+    <Fact>
+    Public Sub TheBitmapConversionToolStartsAndItsLogoReadsBackAtTheBitmapSize()
+        Dim main As frmMain = ProgramHost.Main()
+        Dim folder As String = NewFormat(main)
+        ProgramHost.Run(Sub() main.mnuToolsLogoEZ_Click(Nothing, Nothing))
+        Dim pid As Integer = IsItRunning("LogoEZ")
+        Assert.NotEqual(0, pid)
+        Process.GetProcessById(pid).Kill()
+
+        Dim bmp As String = Path.Combine(folder, "picture.bmp"), lgo As String = Path.Combine(folder, "picture.lgo")
+        Using picture As New Bitmap(37, 11)
+            Graphics.FromImage(picture).Clear(Color.Black)
+            picture.Save(bmp, Imaging.ImageFormat.Bmp)
+        End Using
+        Dim tool As Assembly = Assembly.LoadFrom(Path.Combine(ProgramHost.ProgramFolder, "LogoEZ.exe"))
+        tool.GetType("LogoEZ.LogoEZ").GetMethod("ConvertToLogo").Invoke(Nothing, {bmp, lgo})
+        ProgramHost.Run(Sub()
+                            main.TabControl1.SelectedIndex = 1
+                            main.chkBL0.Checked = True : main.tbBLFile0.Text = lgo
+                        End Sub)
+        Assert.Equal(New Size(37, 11), ProgramHost.Run(Function() main.imBL0.Image.Size))
+        Assert.Equal(New Size(37, 11), ProgramHost.Run(Function() frmReceiptPreview.DefInstance.PictureBox5.Image.Size))
+
+        ' without the tool the program says it is missing
+        Dim program As String = Path.Combine(ProgramHost.ProgramFolder, "LogoEZ.exe")
+        System.IO.File.Move(program, program & ".away")
+        Try
+            Assert.StartsWith("Missing Logo Utility", Assert.Single(ProgramHost.Run(Sub() main.mnuToolsLogoEZ_Click(Nothing, Nothing))))
+        Finally
+            System.IO.File.Move(program & ".away", program)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HelpContentsOpensTheHelpViewerOrSaysItCannotBeFound()
+        Dim main As frmMain = ProgramHost.Main()
+        Assert.Empty(ProgramHost.Run(Sub() main.mnuHelpContents_Click(Nothing, Nothing)))
+        Dim pid As Integer = IsItRunning("winhlp32")
+        Assert.NotEqual(0, pid)
+        Assert.EndsWith("RECEIPTWAREFINANCIAL.HLP", System.IO.File.ReadAllText("/proc/" & pid & "/cmdline").TrimEnd(Chr(0)))
+        Process.GetProcessById(pid).Kill()
+
+        Dim viewer As String = Path.Combine(ProgramHost.ProgramFolder, "winhlp32")
+        System.IO.File.Move(viewer, viewer & ".away")
+        Try
+            Assert.Equal({"Unable to find the Windows Help Application WINHLP32.EXE."}, ProgramHost.Run(Sub() main.mnuHelpContents_Click(Nothing, Nothing)))
+        Finally
+            System.IO.File.Move(viewer & ".away", viewer)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheSplashWithItsOKButtonWhichClosesIt()
+        Dim main As frmMain = ProgramHost.Main()
+        ProgramHost.Run(Sub() main.mnuHelpAbout_Click(Nothing, Nothing))
+        Assert.True(ProgramHost.Run(Function() frmNewSplash.DefInstance.Visible And frmNewSplash.DefInstance.cmdOk.Visible))
+        ProgramHost.Run(Sub() frmNewSplash.DefInstance.cmdOk.PerformClick())
+        Assert.False(ProgramHost.Run(Function() frmNewSplash.DefInstance.Visible))
+        Assert.True(ProgramHost.Run(Function() main.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub TheStartDateCalendarTakesALaterDayAndRefusesAnEarlierOne()
+        Dim main As frmMain = ProgramHost.Main()
+        NewFormat(main)
+        Dim pick As Func(Of Date, List(Of String)) = Function(day) ProgramHost.Run(Sub()
+                                                                                      main.tbFCGIndex.Text = "150" : UpdateFCGFields()
+                                                                                      main.calendarFCG2.SetDate(day)
+                                                                                      GetType(MonthCalendar).GetMethod("OnDateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.calendarFCG2, {New DateRangeEventArgs(day, day)})
+                                                                                  End Sub)
+        Dim later As Date = Today.AddDays(10)
+        Assert.Empty(pick(later))
+        Assert.Equal(Format(later, "MM/dd/yyyy"), fcgItem(150).startDateTxt)
+        Assert.Equal({"Start date cannot be before today's date."}, pick(Today.AddDays(-3)))
+        Assert.Equal(Format(later, "MM/dd/yyyy"), fcgItem(150).startDateTxt)
+    End Sub
+
+End Class
