@@ -17,10 +17,15 @@ Public Class CsgTests
         GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(csg, {New MouseEventArgs(button, 0, x, y, 0)})
     End Sub
 
-    ''' <summary>Shows the CSG tab, which opens the sample window, on item index.</summary>
+    ''' <summary>
+    ''' Shows the CSG tab on item index, which opens a new sample window: one an earlier test left
+    ''' open is closed first.
+    ''' </summary>
     Private Shared Function OpenCsgTab(ByVal main As frmMain, ByVal index As String) As frmCSG
         ProgramHost.Run(Sub()
+                            frmCSG.DefInstance.mnuFileExit_Click(Nothing, Nothing)
                             main.TabControl2.SelectedIndex = 1
+                            main.SSTab1.SelectedTab = main._SSTab1_TabPage9
                             main.SSTab1.SelectedTab = main._SSTab1_TabPage6
                             main.tbCSGIndex.Text = index
                         End Sub)
