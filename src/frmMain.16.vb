@@ -412,10 +412,8 @@ ContinueLoading:
 	''' </summary>
 	Private Sub frmMain_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 		SaveAXIFile()
-		If Not modRegistry.SaveRegSettingOk((mnRegPrimaryKey.HKEY_CURRENT_USER), "NORNENIA\EasyR\Utility", "FormLeft", CStr(Int(VB6.PixelsToTwipsX(Left)))) Then
-		End If
-		If Not modRegistry.SaveRegSettingOk((mnRegPrimaryKey.HKEY_CURRENT_USER), "NORNENIA\EasyR\Utility", "FormTop", CStr(Int(VB6.PixelsToTwipsY(Top)))) Then
-		End If
+		modRegistry.SaveRegSettingOk((mnRegPrimaryKey.HKEY_CURRENT_USER), "NORNENIA\EasyR\Utility", "FormLeft", CStr(Int(VB6.PixelsToTwipsX(Left))))
+		modRegistry.SaveRegSettingOk((mnRegPrimaryKey.HKEY_CURRENT_USER), "NORNENIA\EasyR\Utility", "FormTop", CStr(Int(VB6.PixelsToTwipsY(Top))))
 		Application.Exit()
 	End Sub
 	
