@@ -689,6 +689,23 @@ ErrorHandler:
   End Sub
 
   ''' <summary>
+  ''' Steps 1 and 2 of a download package are done when the format is saved in a file and sChosen,
+  ''' the folder or file step 2 chose, is set; otherwise the user is told which step is missing.
+  ''' </summary>
+  Private Function PackageStepsDone(ByVal sChosen As String) As Boolean
+    If mbNotSaved Then
+      MsgBox("Please save receipt format file before proceeding.")
+    ElseIf mAXIFile = "" Then
+      MsgBox("Please Open receipt format file before proceeding.")
+    ElseIf sChosen = "" Then
+      MsgBox("You must first complete previous steps.", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
+    Else
+      Return True
+    End If
+    Return False
+  End Function
+
+  ''' <summary>
   ''' Step 3 of the PC package: writes the saved receipt format into the chosen folder with the
   ''' folders taken out of its file names, and copies every file it references beside it.
   ''' </summary>
@@ -698,18 +715,7 @@ ErrorHandler:
 
     On Error GoTo ErrorHandler
 
-    If mbNotSaved Then
-      MsgBox("Please save receipt format file before proceeding.")
-      Exit Sub
-    End If
-    If mAXIFile = "" Then
-      MsgBox("Please Open receipt format file before proceeding.")
-      Exit Sub
-    End If
-    If tbRecFileDir.Text = "" Then
-      MsgBox("You must first complete previous steps.", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
-      Exit Sub
-    End If
+    If Not PackageStepsDone(tbRecFileDir.Text) Then Exit Sub
 
     If Not StripPathsFromAXIFile(mAXIFile, Path.Combine(tbRecFileDir.Text, Path.GetFileName(mAXIFile))) Then
       MsgBox("The receipt format file names a logo number over 255.", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
@@ -738,18 +744,7 @@ ErrorHandler:
   Private Sub cmdPrepareBE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPrepareBE.Click
     On Error GoTo ErrorHandler
 
-    If mbNotSaved Then
-      MsgBox("Please save receipt format file before proceeding.")
-      Exit Sub
-    End If
-    If mAXIFile = "" Then
-      MsgBox("Please Open receipt format file before proceeding.")
-      Exit Sub
-    End If
-    If tbBEFile.Text = "" Then
-      MsgBox("You must first complete previous steps.", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
-      Exit Sub
-    End If
+    If Not PackageStepsDone(tbBEFile.Text) Then Exit Sub
 
     If ConfigurePosDL(ID_PDA_PREP, mAXIFile) = False Then Exit Sub
 

@@ -233,15 +233,15 @@ ContinueLoading:
 	End Sub
 	
 	''' <summary>
-	''' This clears and reloads all fields from mAXIFile, then sets each index box before calling
-	''' its matching Update routine.
+	''' This clears and reloads all fields from mAXIFile, or leaves them blank when it is empty, then
+	''' sets each index box before calling its matching Update routine.
 	''' </summary>
 	Private Sub InitOpen()
 		'UPGRADE_WARNING: Couldn't resolve default property of object lbFileRef.Items. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		lbFileRef.Items.Clear()
 		DefInstance.Text = System.Reflection.Assembly.GetExecutingAssembly.GetName.Name & " [" & mAXIFile & "]"
 		Call ClearFields()
-		Call ParseFile(mAXIFile)
+		If mAXIFile <> "" Then Call ParseFile(mAXIFile)
 		
 		tbCSGIndex.Text = VB6.Format(16, "")
 		Call UpdateCSGFields()
@@ -424,25 +424,8 @@ ContinueLoading:
 		If Not SaveAXIFile() Then Exit Sub
 		
 		mAXIFile = ""
+		Call InitOpen()
 		DefInstance.Text = System.Reflection.Assembly.GetExecutingAssembly.GetName.Name
-		Call ClearFields()
-		
-		tbCSGIndex.Text = VB6.Format(16, "")
-		Call UpdateCSGFields()
-		
-		tbRCGIndex.Text = VB6.Format(138, "")
-		Call UpdateRCGFields()
-		
-		tbFCGIndex.Text = VB6.Format(138, "")
-		Call UpdateFCGFields()
-		
-		tbLCIndex.Text = VB6.Format(192, "")
-		Call UpdateLCFields()
-		
-		tbNTIndex.Text = VB6.Format(64, "")
-		Call UpdateNTFields()
-		
-		mbNotSaved = False
 	End Sub
 	
 	''' <summary>
