@@ -43,17 +43,13 @@ Public Class LogoTests
     End Sub
 
     <Fact>
-    Public Sub TheReceiptPreviewShowsTheTopLogoAndTheWatermarkAtTheTrackBarShade()
+    Public Sub TheReceiptPreviewShowsTheTopLogoAndTheWatermarkDotsAtTheTrackBarShade()
         Dim main As frmMain = ProgramHost.Main()
         Dim folder As String = NewFormat(main)
         Dim top As String = MakeLogo(folder, "top.lgo", 120, 30), mark As String = MakeLogo(folder, "mark.lgo", 80, 40)
-        ' the left half of the watermark is black; this is a point inside its first copy
-        Dim inside As New Point((520 - 80) \ 2 + 20, 50 + 20)
-        Dim shadeAt As Func(Of Integer, Single) = Function(shade) ProgramHost.Run(Function()
-                                                                                     main.trackbarWMShadeVal.Value = shade
-                                                                                     GetType(TrackBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.trackbarWMShadeVal, {EventArgs.Empty})
-                                                                                     Return CType(frmReceiptPreview.DefInstance.PictureBox4.Image, Bitmap).GetPixel(inside.X, inside.Y).GetBrightness()
-                                                                                 End Function)
+        ' the first copy of the watermark, centred on the 520-wide receipt, 50 dots down
+        Dim copy As New Rectangle((520 - 80) \ 2, 50, 80, 40)
+        Dim receipt As Bitmap = New Bitmap(Path.Combine(ProgramHost.ProgramFolder, "samplereceipt.bmp"))
         ProgramHost.Run(Sub()
                             main.chkTL.CheckState = CheckState.Checked : main.tbTLFile.Text = top
                             main.chkWM.CheckState = CheckState.Checked : main.tbWMFile.Text = mark
@@ -61,8 +57,24 @@ Public Class LogoTests
 
         Assert.Equal(New Size(120, 30), ProgramHost.Run(Function() frmReceiptPreview.DefInstance.PictureBox1.Image.Size))
         Assert.True(ProgramHost.Run(Function() frmReceiptPreview.DefInstance.PictureBox1.Visible))
-        Dim light As Single = shadeAt(90), dark As Single = shadeAt(20)
-        Assert.True(light < 1 And dark < light)
+        For Each value As Integer In {90, 20}
+            Dim preview As Bitmap = ProgramHost.Run(Function()
+                                                        main.trackbarWMShadeVal.Value = value
+                                                        GetType(TrackBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.trackbarWMShadeVal, {EventArgs.Empty})
+                                                        Return New Bitmap(frmReceiptPreview.DefInstance.PictureBox4.Image)
+                                                    End Function)
+            For y As Integer = copy.Top To copy.Bottom - 1
+                For x As Integer = copy.Left To copy.Right - 1
+                    Dim own As Color = receipt.GetPixel(x, y), shown As Color = preview.GetPixel(x, y)
+                    If x - copy.Left < 40 Then
+                        ' a black dot, drawn with the alpha (100 - value) / 100 over the receipt
+                        Assert.InRange(CInt(shown.R), own.R * value \ 100 - 2, own.R * value \ 100 + 2)
+                    Else
+                        Assert.Equal(own.ToArgb(), shown.ToArgb())
+                    End If
+                Next
+            Next
+        Next
     End Sub
 
     <Fact>
