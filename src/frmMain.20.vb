@@ -168,16 +168,16 @@ Partial Friend Class frmMain
 		' The allowed height is 3-50. Out-of-range input resets to 3, the same default ClearFields
 		' uses.
 		If graphicY < 3 Or graphicY > 50 Or tbGHeight.Text = "" Then
-			MsgBox("Invalid Height parameter for the Surround Graphic." & vbCrLf & "The allowed range is " & VB6.Format(3, "") & " to " & VB6.Format(50, ""), MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxHelp, "")
 			csgItem(Val(tbCSGIndex.Text)).csgBox.height = 3
 			tbGHeight.Text = VB6.Format(3, "")
+			MsgBox("Invalid Height parameter for the Surround Graphic." & vbCrLf & "The allowed range is " & VB6.Format(3, "") & " to " & VB6.Format(50, ""), MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxHelp, "")
 		Else
 			frmCSG.DefInstance.ProcessSampleReceipt_Public()
 			' Valid input returns here. The lines below run only after a rejected value, to bring
 			' the user back to the field.
 			Exit Sub
 		End If
-		SSTab1.SelectedIndex = 6
+		SSTab1.SelectedTab = _SSTab1_TabPage6
 		tbGHeight.Focus()
 	End Sub
 	
@@ -206,15 +206,15 @@ Partial Friend Class frmMain
 		End If
 		graphicX = csgItem(Val(tbCSGIndex.Text)).csgBox.start
 		If graphicX < 0 Or graphicX > start2 Or tbGStart.Text = "" Then
-			MsgBox("Invalid Start parameter for the Surround Graphic." & vbCrLf & "The allowed range is " & VB6.Format(0, "") & " to " & VB6.Format(start2, ""), MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxHelp, "")
 			' A rejected start resets to 15, matching the ClearFields default.
 			csgItem(Val(tbCSGIndex.Text)).csgBox.start = 15
 			tbGStart.Text = VB6.Format(15, "")
+			MsgBox("Invalid Start parameter for the Surround Graphic." & vbCrLf & "The allowed range is " & VB6.Format(0, "") & " to " & VB6.Format(start2, ""), MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxHelp, "")
 		Else
 			frmCSG.DefInstance.ProcessSampleReceipt_Public()
 			Exit Sub
 		End If
-		SSTab1.SelectedIndex = 6
+		SSTab1.SelectedTab = _SSTab1_TabPage6
 		tbGStart.Focus()
 	End Sub
 	
@@ -243,14 +243,14 @@ Partial Friend Class frmMain
 		End If
 		graphicZ = csgItem(Val(tbCSGIndex.Text)).csgBox.width
 		If graphicZ < 1 Or graphicZ > width2 Or tbGWidth.Text = "" Then
-			MsgBox("Invalid Width parameter for the Surround Graphic." & vbCrLf & "The allowed range is " & VB6.Format(1, "") & " to " & VB6.Format(width2, "") & " for the currently selected pitch.", MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxHelp, "")
 			csgItem(Val(tbCSGIndex.Text)).csgBox.width = 15
 			tbGWidth.Text = VB6.Format(15, "")
+			MsgBox("Invalid Width parameter for the Surround Graphic." & vbCrLf & "The allowed range is " & VB6.Format(1, "") & " to " & VB6.Format(width2, "") & " for the currently selected pitch.", MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxHelp, "")
 		Else
 			frmCSG.DefInstance.ProcessSampleReceipt_Public()
 			Exit Sub
 		End If
-		SSTab1.SelectedIndex = 6
+		SSTab1.SelectedTab = _SSTab1_TabPage6
 		tbGWidth.Focus()
 	End Sub
 	

@@ -43,11 +43,11 @@ Partial Friend Class frmMain
 
             ' Val stops at the first non-numeric character, so "12abc" is stored as 12 and passes.
             If csgItem(Val(tbCSGIndex.Text)).DSABox.Height < 1 Or csgItem(Val(tbCSGIndex.Text)).DSABox.Height > 100 Or tbTHeight.Text = "" Then
-                MsgBox("Invalid Height parameter for the Data Surround Area." & vbCrLf & "The allowed range is " & VB6.Format(1, "") & " to " & VB6.Format(100, ""), MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
                 csgItem(Val(tbCSGIndex.Text)).DSABox.Height = 1
                 ' Assigning Text raises TextChanged, which stores the value again and sets
                 ' mbNotSaved unless gbTBNoReentry is set.
                 tbTHeight.Text = VB6.Format(1, "")
+                MsgBox("Invalid Height parameter for the Data Surround Area." & vbCrLf & "The allowed range is " & VB6.Format(1, "") & " to " & VB6.Format(100, ""), MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
             Else
                 'Then validate that the height is buisness deluxe
                 frmCSG.DefInstance.ProcessSampleReceipt_Public()
@@ -57,7 +57,7 @@ Partial Friend Class frmMain
             End If
 
             'UPGRADE_ISSUE: Control SSTab1.Tab could not be resolved. Click for more: 'ms-help://MS.VSCC/commoner/redir/redirect.htm?keyword="243A0E51-FBA6-41A6-AF3C-4AF9646BBDE3"'
-            SSTab1.SelectedIndex = 6
+            SSTab1.SelectedTab = _SSTab1_TabPage6
             ' Selects the tab and returns focus to the box that held the bad value.
             tbTHeight.Focus()
         End If
@@ -105,9 +105,9 @@ Partial Friend Class frmMain
             ' Val("") is 0, which is a valid Start, so an empty box is caught only by the explicit
             ' Text check.
             If csgItem(Val(tbCSGIndex.Text)).DSABox.Start < 0 Or csgItem(Val(tbCSGIndex.Text)).DSABox.Start > lLen Or tbTStart.Text = "" Then
-                MsgBox("Invalid Start parameter for the Data Surround Area." & vbCrLf & "The allowed range is " & VB6.Format(0, "") & " to " & VB6.Format(lLen), MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
                 csgItem(Val(tbCSGIndex.Text)).DSABox.Start = 0
                 tbTStart.Text = VB6.Format(0, "")
+                MsgBox("Invalid Start parameter for the Data Surround Area." & vbCrLf & "The allowed range is " & VB6.Format(0, "") & " to " & VB6.Format(lLen), MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
             Else
                 '''''''''''
 
@@ -117,7 +117,7 @@ Partial Friend Class frmMain
             End If
 
             'UPGRADE_ISSUE: Control SSTab1.Tab could not be resolved. Click for more: 'ms-help://MS.VSCC/commoner/redir/redirect.htm?keyword="243A0E51-FBA6-41A6-AF3C-4AF9646BBDE3"'
-            SSTab1.SelectedIndex = 6
+            SSTab1.SelectedTab = _SSTab1_TabPage6
             tbTStart.Focus()
         End If
     End Sub
@@ -157,11 +157,11 @@ Partial Friend Class frmMain
                 lLen = 44
             End If
             If lRealWidth < 1 Or lRealWidth > lLen Or tbTWidth.Text = "" Then
-                MsgBox("Invalid Width parameter for the Data Surround Area." & vbCrLf & "The allowed range is " & VB6.Format(1, "") & " to " & VB6.Format(lLen) & " for the currently selected pitch.", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
                 ' 44 is within range for both pitches, so the reset value is valid whichever pitch
                 ' is checked.
                 csgItem(Val(tbCSGIndex.Text)).DSABox.Width = 44
                 tbTWidth.Text = VB6.Format(44, "")
+                MsgBox("Invalid Width parameter for the Data Surround Area." & vbCrLf & "The allowed range is " & VB6.Format(1, "") & " to " & VB6.Format(lLen) & " for the currently selected pitch.", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
             Else
                 'Then validate that the Width is buisness deluxe
                 frmCSG.DefInstance.ProcessSampleReceipt_Public()
@@ -170,7 +170,7 @@ Partial Friend Class frmMain
             '''''''''''''''
 
             'UPGRADE_ISSUE: Control SSTab1.Tab could not be resolved. Click for more: 'ms-help://MS.VSCC/commoner/redir/redirect.htm?keyword="243A0E51-FBA6-41A6-AF3C-4AF9646BBDE3"'
-            SSTab1.SelectedIndex = 6
+            SSTab1.SelectedTab = _SSTab1_TabPage6
             tbTWidth.Focus()
         End If
     End Sub

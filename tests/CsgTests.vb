@@ -77,6 +77,29 @@ Public Class CsgTests
     End Sub
 
     <Fact>
+    Public Sub AnOutOfRangeStartLeftGivesOneMessageAndTheResetValueOnTheCsgTab()
+        Dim main As frmMain = ProgramHost.Main()
+        Dim csg As frmCSG = OpenCsgTab(main, "32")
+        ProgramHost.Run(Sub()
+                            main.tbCSGTrigger.Text = "TOTAL"
+                            main.tbGStart.Text = "99"
+                        End Sub)
+        ' the sample window repaints while the message is shown, as it does when a box over it closes
+        Dim repainted As Boolean = False
+        Dim messages As List(Of String) = ProgramHost.Run(Sub() GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.tbGStart, {EventArgs.Empty}),
+                                                          Sub(box)
+                                                              ' a second message means the old value was drawn: the reset value ends the repeats
+                                                              If repainted Then csgItem(32).csgBox.start = 15 Else repainted = True : csg.Refresh()
+                                                              ProgramHost.Click(box, Nothing)
+                                                          End Sub)
+
+        Assert.Equal({"Invalid Start parameter for the Surround Graphic." & vbCrLf & "The allowed range is 0 to 43"}, messages)
+        Assert.Equal("15", ProgramHost.Run(Function() main.tbGStart.Text))
+        Assert.Equal(15, csgItem(32).csgBox.start)
+        Assert.Same(main._SSTab1_TabPage6, ProgramHost.Run(Function() main.SSTab1.SelectedTab))
+    End Sub
+
+    <Fact>
     Public Sub SaveThenOpenOfAReceiptTextGivesTheSameTextAndCancelKeepsIt()
         Dim main As frmMain = ProgramHost.Main()
         Dim csg As frmCSG = OpenCsgTab(main, "16")
