@@ -808,6 +808,7 @@ ErrorHandler:
     fdlg.DefaultExt = ".BEC"
     fdlg.FileName = ""
     fdlg.Filter = "PDA-Ready file (*.bec)|*.bec|All Files (*.*)|*.*"
+    fdlg.CheckFileExists = False
 
     fdlg.ShowDialog()
 

@@ -168,7 +168,6 @@ L_RETURN:
     End Sub
 
     Public Sub mnuPaperType_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPaperType.Click
-        Dim frmPaper As frmPaperType = New frmPaperType()
         ' The paper type is captured before the dialog, so the format is marked unsaved only when
         ' gintPaperType differs afterwards.
         Dim paperType As Short = gintPaperType

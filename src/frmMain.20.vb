@@ -56,10 +56,10 @@ Partial Friend Class frmMain
 		Dim pos As Short
 		Dim dir As String, p As Short
 		p = VB.Len(tbBEFile.Text)
-		' Scans backwards for the last backslash. The stored directory keeps that backslash, for
+		' Scans backwards for the last backslash or slash. The stored directory keeps it, for
 		' example "C:\logos\a.bmp" gives "C:\logos\".
 		For pos = p To 1 Step -1
-			If VB.Mid(tbBEFile.Text, pos, 1) = "\" Then
+			If VB.Mid(tbBEFile.Text, pos, 1) = "\" Or VB.Mid(tbBEFile.Text, pos, 1) = "/" Then
 				dir = VB.Mid(tbBEFile.Text, 1, pos)
 				Exit For
 			End If

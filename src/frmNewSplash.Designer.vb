@@ -177,8 +177,8 @@ Partial Class frmNewSplash
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.ClientSize = New System.Drawing.Size(445, 351)
         Me.ControlBox = False
-        Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.cmdOk)
+        Me.Controls.Add(Me.PictureBox1)
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Me.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None

@@ -120,6 +120,25 @@ Public Class LogoTests
     End Sub
 
     <Fact>
+    Public Sub PaperTypeOpensOnTheTypeOfTheOpenedFormatAndCancelKeepsIt()
+        Dim main As frmMain = ProgramHost.Main()
+        Dim axi As String = Path.Combine(NewFormat(main), "type4.axi")
+        System.IO.File.WriteAllLines(axi, {"' Paper Type", "[HEX] 1D 81 04 7F"})
+        ProgramHost.Run(Sub() main.mnuFileOpen_Click(Nothing, Nothing), ProgramHost.ChooseFile(axi))
+        ' as at the first opening in a session, the dialog has no default instance yet
+        ProgramHost.Run(Sub() frmPaperType.DefInstance = Nothing)
+        Dim shown As String = Nothing
+        ProgramHost.Run(Sub() main.mnuPaperType_Click(Nothing, Nothing),
+                        Sub(dialog)
+                            shown = ProgramHost.AllControls(dialog).OfType(Of RadioButton)().Single(Function(r) r.Checked).Text
+                            ProgramHost.Click(dialog, "Cancel")
+                        End Sub)
+
+        Assert.Equal("Type 4.  P320BB", shown)
+        Assert.Equal(4, gintPaperType)
+    End Sub
+
+    <Fact>
     Public Sub TheBitmapConversionToolStartsAndItsLogoReadsBackAtTheBitmapSize()
         Dim main As frmMain = ProgramHost.Main()
         Dim folder As String = NewFormat(main)
@@ -175,6 +194,8 @@ Public Class LogoTests
         Dim main As frmMain = ProgramHost.Main()
         ProgramHost.Run(Sub() main.mnuHelpAbout_Click(Nothing, Nothing))
         Assert.True(ProgramHost.Run(Function() frmNewSplash.DefInstance.Visible And frmNewSplash.DefInstance.cmdOk.Visible))
+        ' the button lies above the splash picture
+        Assert.Same(frmNewSplash.DefInstance.cmdOk, ProgramHost.Run(Function() frmNewSplash.DefInstance.GetChildAtPoint(frmNewSplash.DefInstance.cmdOk.Location + New Size(2, 2))))
         ProgramHost.Run(Sub() frmNewSplash.DefInstance.cmdOk.PerformClick())
         Assert.False(ProgramHost.Run(Function() frmNewSplash.DefInstance.Visible))
         Assert.True(ProgramHost.Run(Function() main.Visible))

@@ -63,7 +63,10 @@ Public Class PackageTests
         ProgramHost.Run(Sub() main.mnuFileSaveAs_Click(Nothing, Nothing), ProgramHost.ChooseFile(Path.Combine(folder, "shop.axi")))
         Target(main, True)
         Assert.Equal({"You must first complete previous steps."}, ProgramHost.Run(Sub() main.cmdPrepareBE.PerformClick()))
-        ProgramHost.Run(Sub() main.tbBEFile.Text = pdaFile)
+        ' step 2 names a file that does not exist yet
+        Assert.Empty(ProgramHost.Run(Sub() main.cmdGetBEFile.PerformClick(), ProgramHost.ChooseFile(pdaFile)))
+        Assert.Equal(pdaFile, ProgramHost.Run(Function() main.tbBEFile.Text))
+        Assert.Equal(folder & Path.DirectorySeparatorChar, GetRegSetting(1, "NORNENIA\EasyR\Utility", "BECFileDir"))
 
         Assert.Empty(ProgramHost.Run(Sub() main.cmdPrepareBE.PerformClick()))
 

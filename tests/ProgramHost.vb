@@ -167,6 +167,8 @@ Friend Module ProgramHost
                    Dim nameBox As ComboBox = AllControls(dialog).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
                    nameBox.Text = fileName
                    Click(dialog, If(AllControls(dialog).OfType(Of Button)().Any(Function(b) b.Text = "Save"), "Save", "Open"))
+                   ' a dialog that refused the name is cancelled, so the run goes on
+                   If dialog.DialogResult = DialogResult.None Then Click(dialog, "Cancel")
                End Sub
     End Function
 
