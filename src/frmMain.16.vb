@@ -198,7 +198,7 @@ ContinueLoading:
 		
 		On Error Resume Next
 		v = GetCommandLine(Nothing)
-		If Not IsNothing(v(0)) Then
+		If Not IsNothing(v(UBound(v))) Then
 			If Err.Number <> 0 Then
 				' If reading the arguments raised an error, the title shows empty brackets and no
 				' project is opened.

@@ -1,6 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports System.IO
+Imports System.Runtime.InteropServices
 Imports System.Linq
 Imports System.Threading
 Imports System.Windows.Forms
@@ -32,13 +33,13 @@ Friend Module ProgramHost
         Return mMain
     End Function
 
-    ''' <summary>Ends the program if it runs and starts it again.</summary>
-    Friend Function Restart() As frmMain
+    ''' <summary>Ends the program if it runs and starts it again, with these command line arguments.</summary>
+    Friend Function Restart(ParamArray ByVal arguments As String()) As frmMain
         If mUiThread IsNot Nothing AndAlso mUiThread.IsAlive Then
             Run(Sub() Application.Exit())
             mUiThread.Join()
         End If
-        Start()
+        Start(arguments)
         Return mMain
     End Function
 
@@ -47,7 +48,16 @@ Friend Module ProgramHost
         Return mUiThread.Join(seconds * 1000)
     End Function
 
-    Friend Sub Start()
+    ''' <summary>Mono's own: sets the arguments the process reports as its command line.</summary>
+    <DllImport("__Internal")>
+    Private Function mono_runtime_set_main_args(ByVal argc As Integer, ByVal argv As String()) As Integer
+    End Function
+
+    Friend Sub Start(ParamArray ByVal arguments As String())
+        ' The program reads its arguments from the process's command line, which here is the test
+        ' runner's: it is given the program's own, as "ReceiptWare.exe arguments" would have.
+        Dim commandLine As String() = {Path.Combine(ProgramFolder, "ReceiptWare.exe")}.Concat(arguments).ToArray()
+        mono_runtime_set_main_args(commandLine.Length, commandLine)
         If mRegistry Is Nothing Then
             ' Mono keeps the registry in files; each test run gets its own.
             mRegistry = Path.Combine(Path.GetTempPath(), "rw-registry-" & Guid.NewGuid().ToString("N"))
