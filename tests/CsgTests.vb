@@ -82,11 +82,14 @@ Public Class CsgTests
         Dim csg As frmCSG = OpenCsgTab(main, "32")
         ProgramHost.Run(Sub()
                             main.tbCSGTrigger.Text = "TOTAL"
-                            main.tbGStart.Text = "99"
+                            csg.Refresh()
                         End Sub)
         ' the sample window repaints while the message is shown, as it does when a box over it closes
         Dim repainted As Boolean = False
-        Dim messages As List(Of String) = ProgramHost.Run(Sub() GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.tbGStart, {EventArgs.Empty}),
+        Dim messages As List(Of String) = ProgramHost.Run(Sub()
+                                                              main.tbGStart.Text = "99"
+                                                              GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.tbGStart, {EventArgs.Empty})
+                                                          End Sub,
                                                           Sub(box)
                                                               ' a second message means the old value was drawn: the reset value ends the repeats
                                                               If repainted Then csgItem(32).csgBox.start = 15 Else repainted = True : csg.Refresh()
