@@ -54,6 +54,8 @@ Public Class DownloadTests
         Assert.StartsWith("There was an error downloading to the printer.", Assert.Single(messages))
         Assert.StartsWith("Download failed: ", StatusLines().Last())
         Assert.Contains("top.lgo", StatusLines().Last())
+        ' the logo is put back, so the program is left on files that exist
+        MakeLogo(folder, "top.lgo", 32, 8)
     End Sub
 
     <Fact>

@@ -62,6 +62,7 @@ Public Class PackageTests
                         End Sub)
         ProgramHost.Run(Sub() main.mnuFileSaveAs_Click(Nothing, Nothing), ProgramHost.ChooseFile(Path.Combine(folder, "shop.axi")))
         Target(main, True)
+        ProgramHost.Run(Sub() main.tbBEFile.Text = "")
         Assert.Equal({"You must first complete previous steps."}, ProgramHost.Run(Sub() main.cmdPrepareBE.PerformClick()))
         ' step 2 names a file that does not exist yet
         Assert.Empty(ProgramHost.Run(Sub() main.cmdGetBEFile.PerformClick(), ProgramHost.ChooseFile(pdaFile)))

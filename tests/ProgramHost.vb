@@ -19,6 +19,7 @@ Friend Module ProgramHost
     Private mUiThread As Thread
     Private mMain As frmMain
     Private mRegistry As String
+    Private ReadOnly mThrown As New List(Of Exception)
 
     ''' <summary>The folder the program runs from (its stand-ins and files lie there).</summary>
     Friend ReadOnly Property ProgramFolder As String
@@ -62,6 +63,11 @@ Friend Module ProgramHost
             ' Mono keeps the registry in files; each test run gets its own.
             mRegistry = Path.Combine(Path.GetTempPath(), "rw-registry-" & Guid.NewGuid().ToString("N"))
             Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", mRegistry)
+            ' Mono's own handler would print an exception the program does not catch and end the
+            ' program unseen: it is kept here, and Run fails the test it happens in with it.
+            AddHandler Application.ThreadException, Sub(sender, e)
+                                                        SyncLock mThrown : mThrown.Add(e.Exception) : End SyncLock
+                                                    End Sub
         End If
         mMain = Nothing
         ' A new process starts with no forms; after an earlier run in this one ended, its
@@ -106,7 +112,7 @@ Friend Module ProgramHost
     ''' Runs action on the program's thread. Every modal window it opens meanwhile (a message box, a
     ''' file dialog, a dialog of the program) is given to answer on that thread, which must close
     ''' it; without answer, message boxes are answered with their first button. Returns the texts of
-    ''' the message boxes shown.
+    ''' the message boxes shown; an exception the program did not catch meanwhile fails the test.
     ''' </summary>
     Friend Function Run(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
         Dim messages As New List(Of String)
@@ -136,6 +142,13 @@ Friend Module ProgramHost
             Thread.Sleep(50)
         Loop
         mMain.EndInvoke(result)
+        SyncLock mThrown
+            If mThrown.Count > 0 Then
+                Dim thrown As Exception = mThrown(0)
+                mThrown.Clear()
+                Throw New InvalidOperationException("the program threw " & thrown.GetType().Name & ": " & thrown.Message, thrown)
+            End If
+        End SyncLock
         Return messages
     End Function
 
