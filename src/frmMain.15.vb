@@ -81,7 +81,7 @@ Partial Friend Class frmMain
                 rbCSGTextColor.Checked = True
             Case Else
                 csgItem(Val(tbCSGIndex.Text)).bTextColor = True
-                rbCSGTextMonochrome.Checked = True
+                rbCSGTextColor.Checked = True
         End Select
 
         Select Case rec.bReplace
@@ -261,7 +261,9 @@ Partial Friend Class frmMain
         ' underline, color, color reverse. For example, "T100100" is bold plus underline. Double
         ' height, double width and compressed are not part of the name; they only change the box
         ' size below.
+        Dim OldImg As System.Drawing.Image = imFrom(i).Image
         imFrom(i).Image = CType(VB6.LoadResPicture(S, VB6.LoadResConstants.ResBitmap), System.Drawing.Image)
+        If Not OldImg Is Nothing Then OldImg.Dispose()
 
         ' This second load is used only to read the bitmap's own size, so the box size never
         ' compounds from an earlier stretch.
@@ -280,6 +282,7 @@ Partial Friend Class frmMain
             ' so compressed has no effect while double wide is checked.
             imFrom(i).Width = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Img.Width) * 1.7)
         End If
+        Img.Dispose()
 
         imFrom(i).SizeMode = PictureBoxSizeMode.StretchImage
         imFrom(i).Visible = True
@@ -334,7 +337,9 @@ Partial Friend Class frmMain
 
         ' The resource name uses the same "T" plus six-flag layout as RedrawFromString, built from
         ' the Sub checkboxes.
+        Dim OldImg As System.Drawing.Image = imTo(i).Image
         imTo(i).Image = CType(VB6.LoadResPicture(S, VB6.LoadResConstants.ResBitmap), System.Drawing.Image)
+        If Not OldImg Is Nothing Then OldImg.Dispose()
 
         Img = CType(VB6.LoadResPicture(S, VB6.LoadResConstants.ResBitmap), System.Drawing.Image)
         imTo(i).Width = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Img.Width) * X)
@@ -347,6 +352,7 @@ Partial Friend Class frmMain
         If chkDblWideSub(i).CheckState = System.Windows.Forms.CheckState.Checked Then
             imTo(i).Width = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Img.Width) * 1.7)
         End If
+        Img.Dispose()
 
         imTo(i).SizeMode = PictureBoxSizeMode.StretchImage
         imTo(i).Visible = True
@@ -466,9 +472,11 @@ Partial Friend Class frmMain
 
         If Not PrintSampleRcpt(fc, sectionKey) Then
             MsgBox("Failed to write Sample Receipt", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
+            fc.Close()
+            Exit Sub
         End If
 
-        ' The file is closed even when writing failed, and the send below is still attempted. The
+        ' The file is closed before the send below. The
         ' send result is not acted on.
         fc.Close()
 
