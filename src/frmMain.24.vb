@@ -25,7 +25,7 @@ Partial Friend Class frmMain
 
             idx = i
 
-            x = csgItem(i).dsaBox.start + 1
+            x = csgItem(i).dsaBox.start
             If x < 0 Then
                 Call MsgBox("Invalid Start parameter for the Data Surround Area on Trigger #" & VB6.Format(i) & "." & vbCrLf & "The allowed range is " & VB6.Format(CShort(0)) & " to " & VB6.Format(CShort(43)) & " for standard pitch, and" & vbCrLf & VB6.Format(CShort(0)) & " to " & VB6.Format(CShort(55)) & " for compressed pitch." & vbCrLf & "**This trigger will NOT be saved.**", MsgBoxStyle.MsgBoxHelp + MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
                 ' Validation failures exit with the result still True, so the caller moves on to
