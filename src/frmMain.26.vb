@@ -328,12 +328,12 @@ ErrSection:
 	Private Sub calendarFCG2_DateSelected(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.DateRangeEventArgs) Handles calendarFCG2.DateSelected
 		
 		mbNotSaved = True
-		stDate = calendarFCG2.SelectionEnd
-		If stDate < Today Then
+		If calendarFCG2.SelectionEnd < Today Then
 			MsgBox("Start date cannot be before today's date.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
-		ElseIf ( tbFCGEndDate.Text <> "") And (stDate > eDate) Then 
+		ElseIf ( tbFCGEndDate.Text <> "") And (calendarFCG2.SelectionEnd > eDate) Then 
 			MsgBox("Start date cannot be greater than end date.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
 		Else
+			stDate = calendarFCG2.SelectionEnd
 			tbFCGStartDate.Text = Format(calendarFCG2.SelectionEnd, "MM/dd/yyyy")
 			
 			fcgItem(Val(tbFCGIndex.Text)).startDateTxt = tbFCGStartDate.Text
@@ -344,12 +344,12 @@ ErrSection:
 	Private Sub calendarFCG3_DateSelected(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.DateRangeEventArgs) Handles calendarFCG3.DateSelected
 		
 		mbNotSaved = True
-		eDate = calendarFCG3.SelectionEnd
-		If eDate < Today Then
+		If calendarFCG3.SelectionEnd < Today Then
 			MsgBox("End date cannot be before today's date.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
-		ElseIf ( tbFCGStartDate.Text <> "") And (stDate > eDate) Then 
+		ElseIf ( tbFCGStartDate.Text <> "") And (stDate > calendarFCG3.SelectionEnd) Then 
 			MsgBox("Start date cannot be greater than end date.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
 		Else
+			eDate = calendarFCG3.SelectionEnd
 			tbFCGEndDate.Text = Format(calendarFCG3.SelectionEnd, "MM/dd/yyyy")
 			
 			fcgItem(Val(tbFCGIndex.Text)).endDateTxt = tbFCGEndDate.Text
