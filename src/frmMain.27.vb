@@ -35,6 +35,7 @@ Partial Friend Class frmMain
         ' newly checked button applies its mode.
         If rbRCGTimeDate_time.Checked = True Then
             grpRCGAmPm.Enabled = True
+            calendarRCG1.Visible = False
             ' timeDateType codes are 0 = time, 1 = every other day, 2 = start-end.
             rcgItem(Val(Me.tbRCGIndex.Text)).timeDateType = 0 ' time 
             Me.tbRCGEveryOtherDay.Enabled = False
@@ -131,20 +132,21 @@ L0:
     Private Sub calendarRCG2_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles calendarRCG2.DateSelected
         mbNotSaved = True ' We changed something
 
-        stDate = calendarRCG2.SelectionEnd()    ' we need to validate that the stDate is not later than the end date if
+        Dim newStDate As Date = calendarRCG2.SelectionEnd()    ' we need to validate that the stDate is not later than the end date if
         ' Date.Today has no time part, so picking today itself is allowed.
-        If stDate < Date.Today Then
+        If newStDate < Date.Today Then
             MsgBox("Start date cannot be before today's date.", 48)
             calendarRCG2.Visible = False
             Exit Sub
         End If
         ' The range check runs only once an end date has been entered. A rejected pick leaves the
         ' text box and rcgItem unchanged.
-        If tbRCGEndDate.Text <> "" And stDate > eDate Then
+        If tbRCGEndDate.Text <> "" And newStDate > eDate Then
             MsgBox("Start date cannot be greater than end date.", 48)
             calendarRCG2.Visible = False
             Exit Sub
         End If
+        stDate = newStDate
         tbRCGStartDate.Text = VB.Format(calendarRCG2.SelectionEnd, "MM/dd/yyyy")
         rcgItem(Val(Me.tbRCGIndex.Text)).startDateTxt = tbRCGStartDate.Text
         calendarRCG2.Visible = False
@@ -154,18 +156,19 @@ L0:
     Private Sub calendarRCG3_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles calendarRCG3.DateSelected
         mbNotSaved = True ' We changed something
 
-        eDate = calendarRCG3.SelectionEnd    ' we need to validate that the stDate is not later than the end date if
-        If eDate < Date.Today Then
+        Dim newEDate As Date = calendarRCG3.SelectionEnd    ' we need to validate that the stDate is not later than the end date if
+        If newEDate < Date.Today Then
             MsgBox("End date cannot be before today's date.", 48)
             calendarRCG3.Visible = False
             Exit Sub
         End If
         ' The range check runs only once a start date has been entered.
-        If tbRCGStartDate.Text <> "" And stDate > eDate Then
+        If tbRCGStartDate.Text <> "" And stDate > newEDate Then
             MsgBox("Start date cannot be greater than end date.", 48)
             calendarRCG3.Visible = False
             Exit Sub
         End If
+        eDate = newEDate
         tbRCGEndDate.Text = VB.Format(calendarRCG3.SelectionEnd, "MM/dd/yyyy")
         rcgItem(Val(Me.tbRCGIndex.Text)).endDateTxt = tbRCGEndDate.Text
         calendarRCG3.Visible = False
