@@ -15,6 +15,7 @@ Module modAssociate
 	
 	Private Declare Function RegCreateKey Lib "advapi32.dll"  Alias "RegCreateKeyA"(ByVal hKey As Integer, ByVal lpSubKey As String, ByRef phkResult As Integer) As Integer
 	Private Declare Function RegSetValue Lib "advapi32.dll"  Alias "RegSetValueA"(ByVal hKey As Integer, ByVal lpSubKey As String, ByVal dwType As Integer, ByVal lpData As String, ByVal cbData As Integer) As Integer
+	Private Declare Function RegCloseKey Lib "advapi32.dll" (ByVal hKey As Integer) As Integer
 	
 	''' <summary>
 	''' The Integer literal is negative, -2147483648, which carries the same bits as the Win32
@@ -42,22 +43,25 @@ Module modAssociate
 		sValue = "ReceiptWare File"
 		ReturnValue = RegCreateKey(HKEY_CLASSES_ROOT, strKeyName, hKey)
 		ReturnValue = RegSetValue(hKey, "", REG_SZ, sValue, 0)
+		RegCloseKey(hKey)
 		
 		strKeyName = ".AXI"
 		sValue = "ReceiptWare"
 		ReturnValue = RegCreateKey(HKEY_CLASSES_ROOT, strKeyName, hKey)
 		ReturnValue = RegSetValue(hKey, "", REG_SZ, sValue, 0)
+		RegCloseKey(hKey)
 		
 		' hKey from this call is reused by both writes below, so both subkeys land under
 		' ReceiptWare.
 		strKeyName = "ReceiptWare"
 		' The shell replaces %1 with the path of the file being opened.
-		sValue = VB6.GetPath() & "\" & VB6.GetEXEName() & ".exe %1"
+		sValue = VB6.GetPath() & "\" & VB6.GetEXEName() & ".exe ""%1"""
 		ReturnValue = RegCreateKey(HKEY_CLASSES_ROOT, strKeyName, hKey)
 		ReturnValue = RegSetValue(hKey, "shell\open\command", REG_SZ, sValue, MAX_PATH)
 		
 		' ",1" selects icon index 1 inside the executable.
 		sValue = VB6.GetPath() & "\" & VB6.GetEXEName() & ".exe,1"
 		ReturnValue = RegSetValue(hKey, "DefaultIcon", REG_SZ, sValue, MAX_PATH)
+		RegCloseKey(hKey)
 	End Sub
 End Module
