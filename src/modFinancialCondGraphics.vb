@@ -89,7 +89,7 @@ Module modFinancialCondGraphics
                 frmMain.DefInstance.rbFCGTotal_Deposit.Checked = True
             Case Else
                 MsgBox("Invalid choice for deposit section. Default to Deposit", MsgBoxStyle.Information)
-                frmMain.DefInstance.rbFCGTotal_NewAccts.Checked = True
+                frmMain.DefInstance.rbFCGTotal_Deposit.Checked = True
         End Select
 
         frmMain.DefInstance.tbFCGDepAmt.Text = fcgItem(iSub).depositAmt
@@ -139,8 +139,8 @@ Module modFinancialCondGraphics
         ' A logo file is required once any of the three condition groups is enabled.
         If frmMain.DefInstance.tbFCGFile.Text = "" Then
             If frmMain.DefInstance.chkFCGEnableGrp_Total.Checked = True Or frmMain.DefInstance.chkFCGEnableGrp_DepBal.Checked = True Or frmMain.DefInstance.chkFCGEnableGrp_TimeDate.Checked = True Then
-                MsgBox("The total format field cannot be empty if Enable Total is selected")
-                frmMain.DefInstance.comboTotalFormat.Focus()
+                MsgBox("The logo file field cannot be empty if a condition group is enabled")
+                frmMain.DefInstance.tbFCGFile.Focus()
                 Exit Function
             End If
         End If
