@@ -134,6 +134,9 @@ FindErrHnd:
             ' If the utility was not run, the status file was already deleted by ConfigurePosDL,
             ' so this returns False without a message.
             If (Not DLStatusOK(True)) Then
+                SendFileToPrinter = False
+            Else
+                SendFileToPrinter = True
             End If
         End If
 
