@@ -58,9 +58,10 @@ Module modPrintObject
 
         ' Determine the size of the screenshot
         Dim size As Rectangle = New Rectangle(sender.Location, sender.Size)
-        Dim screenSize As Rectangle = sender.RectangleToScreen(size)
+        Dim screenSize As Rectangle = If(sender.Parent Is Nothing, size, sender.Parent.RectangleToScreen(size))
 
         ' Create the image
+        If screenshot IsNot Nothing Then screenshot.Dispose()
         screenshot = New Bitmap(screenSize.Width, screenSize.Height)
         Dim g As Graphics = Graphics.FromImage(screenshot)
 
@@ -69,6 +70,8 @@ Module modPrintObject
 
         ' Determine the source point
         Dim sourcePoint As Point = New Point(screenSize.Location.X, screenSize.Location.Y)
+        g.CopyFromScreen(sourcePoint, destinationPoint, screenSize.Size)
+        g.Dispose()
 
     End Sub
 
@@ -78,6 +81,7 @@ Module modPrintObject
         Dim size As Rectangle = New Rectangle((myform).Location, myform.Size)
 
         ' Create the image
+        If screenshot IsNot Nothing Then screenshot.Dispose()
         screenshot = New Bitmap(size.Width, size.Height)
         Dim g As Graphics = Graphics.FromImage(screenshot)
 
@@ -86,6 +90,8 @@ Module modPrintObject
 
         ' Determine the source point
         Dim sourcePoint As Point = New Point(size.Location.X, size.Location.Y)
+        g.CopyFromScreen(sourcePoint, destinationPoint, size.Size)
+        g.Dispose()
 
     End Sub
 
@@ -95,6 +101,7 @@ Module modPrintObject
         Dim size As Rectangle = myform.ClientRectangle
 
         ' Create the image
+        If screenshot IsNot Nothing Then screenshot.Dispose()
         screenshot = New Bitmap(size.Width, size.Height)
         Dim g As Graphics = Graphics.FromImage(screenshot)
 
@@ -103,6 +110,8 @@ Module modPrintObject
 
         ' Determine the source point
         Dim sourcePoint As Point = New Point(size.Location.X + (myform).Location.X, size.Location.Y + (myform).Location.Y + (myform.Height - size.Height))
+        g.CopyFromScreen(sourcePoint, destinationPoint, size.Size)
+        g.Dispose()
 
     End Sub
 
@@ -137,6 +146,7 @@ Module modPrintObject
                 ' Cancelling the file dialog abandons the whole job.
                 If (save.ShowDialog() = DialogResult.OK) Then
                     ' Continue to print ...
+                    d.PrinterSettings.PrintFileName = save.FileName
                 Else
                     Return
                 End If
@@ -162,6 +172,8 @@ Module modPrintObject
 
         ' Display the dialog
         ppvd.ShowDialog()
+        ppvd.Dispose()
+        d.Dispose()
 
     End Sub
 
