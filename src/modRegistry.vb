@@ -126,7 +126,7 @@ Module modRegistry
 
         regSect = regSect & strSection
 
-        rKey = Microsoft.Win32.Registry.LocalMachine
+        If r = HKEY_CURRENT_USER Then rKey = Microsoft.Win32.Registry.CurrentUser Else rKey = Microsoft.Win32.Registry.LocalMachine
 
         ' CreateSubKey opens the section or creates it if absent. This needs write access to the
         ' hive even for a read.
@@ -194,7 +194,7 @@ GetError:
         regSect = regSect & strSection
 
         'Create
-        rKey = Microsoft.Win32.Registry.LocalMachine
+        If r = HKEY_CURRENT_USER Then rKey = Microsoft.Win32.Registry.CurrentUser Else rKey = Microsoft.Win32.Registry.LocalMachine
 
         x = rKey.OpenSubKey(regSect, True)
 
