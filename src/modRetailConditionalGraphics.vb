@@ -29,7 +29,7 @@ Module modRetailConditionalGraphics
 		FF.WriteLine("' Retail Conditional Graphics")
 		For s = 138 To 237
 			If rcgItem(s).rcgValid Then
-				i = True
+				i = WriteRetailConditionalGraphics
                 ' MgrRecieptDetails.cs lines 10194 - 10220
                 ' if the print speed was set then write the speed command out to the file
                 If cgItem(s).printSpeed <> 0 Then
@@ -181,7 +181,7 @@ Err1:
 			
 		End If
 		
-		If frmMain.DefInstance.chkRCGEnableTimeDate.Checked Then
+		If BuildRCGObject And frmMain.DefInstance.chkRCGEnableTimeDate.Checked Then
 			
 			BuildRCGObject = False
 			
