@@ -253,6 +253,7 @@ Partial Friend Class frmMain
 	Private Sub rbFCGTimeDate_time_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles rbFCGTimeDate_time.CheckedChanged
 		If rbFCGTimeDate_time.Checked Then
 			grpFCGTimeAmPm.Enabled = True
+			calendarFCG1.Visible = False
 			tbFCGEveryOtherDay.Enabled = False
 			cmdGetFCGEveryOtherDay.Enabled = False
 			calendarFCG2.Visible = False
