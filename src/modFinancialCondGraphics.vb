@@ -306,9 +306,8 @@ checkForFCGSelected_Error:
 
         For CurrentFCG = 138 To 237
             If fcgItem(CurrentFCG).fcgValid = True Then
-                ' Once any slot is reached, the error path returns -1 instead of the partial
-                ' count. With no valid slot it returns 0.
-                FCGValue = -1
+                ' The error path returns the count of slots written before the failing one.
+                FCGValue = WriteFinancialConditionalGraphics
                 If cgItem(CurrentFCG).printSpeed <> 0 Then
                     ' Splits the speed into low and high bytes, for example 300 gives low 44 and
                     ' high 1.
