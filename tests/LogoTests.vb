@@ -215,6 +215,39 @@ Public Class LogoTests
         Assert.Equal(Format(later, "MM/dd/yyyy"), fcgItem(150).startDateTxt)
         Assert.Equal({"Start date cannot be before today's date."}, pick(Today.AddDays(-3)))
         Assert.Equal(Format(later, "MM/dd/yyyy"), fcgItem(150).startDateTxt)
+        ' a start refused for lying after the end date leaves the range to the accepted start
+        Dim pickEnd As Func(Of Date, List(Of String)) = Function(day) ProgramHost.Run(Sub()
+                                                                                         main.calendarFCG3.SetDate(day)
+                                                                                         GetType(MonthCalendar).GetMethod("OnDateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.calendarFCG3, {New DateRangeEventArgs(day, day)})
+                                                                                     End Sub)
+        Assert.Empty(pickEnd(later.AddDays(5)))
+        Assert.Equal({"Start date cannot be greater than end date."}, pick(later.AddDays(10)))
+        Assert.Empty(pickEnd(later.AddDays(2)))
+        Assert.Equal({Format(later, "MM/dd/yyyy"), Format(later.AddDays(2), "MM/dd/yyyy")}, {fcgItem(150).startDateTxt, fcgItem(150).endDateTxt})
+    End Sub
+
+    <Fact>
+    Public Sub RetailNextKeepsASlotWhoseTotalFormatIsEmptyAndStoresAFilledOne()
+        Dim main As frmMain = ProgramHost.Main()
+        Dim rcg As String = MakeLogo(NewFormat(main), "rcg.lgo", 32, 8)
+        ProgramHost.Run(Sub()
+                            main.TabControl2.SelectedIndex = 1
+                            main.SSTab1.SelectedTab = main._SSTab1_TabPage10
+                            main.tbRCGIndex.Text = "160" : UpdateRCGFields()
+                            main.tbRCGFile.Text = rcg
+                            main.chkRCGEnableTotal.Checked = True
+                            main.chkRCGEnableTimeDate.Checked = True : main.rbRCGTimeDate_StartEnd.Checked = True
+                            main.tbRCGStartDate.Text = "01/05/2027" : main.tbRCGEndDate.Text = "02/06/2027"
+                        End Sub)
+        ' the date part is complete, the total part is not
+        Assert.Equal({"The total format field cannot be empty if Enable Total is selected"}, ProgramHost.Run(Sub() main.cmdNextRCGTrig.PerformClick()))
+        Assert.Equal("160", ProgramHost.Run(Function() main.tbRCGIndex.Text))
+        ProgramHost.Run(Sub() main.comboTotalFormat.SelectedItem = "TOTAL")
+        Assert.Empty(ProgramHost.Run(Sub() main.cmdNextRCGTrig.PerformClick()))
+        Assert.Equal("161", ProgramHost.Run(Function() main.tbRCGIndex.Text))
+        Assert.Equal({rcg, "TOTAL", "01/05/2027", "02/06/2027"}, {rcgItem(160).FileName, rcgItem(160).totalText, rcgItem(160).startDateTxt, rcgItem(160).endDateTxt})
+        Assert.True(rcgItem(160).totalEnable And rcgItem(160).timeDateEnable)
+        ProgramHost.Run(Sub() main.TabControl2.SelectedIndex = 0)
     End Sub
 
 End Class
