@@ -167,10 +167,10 @@ Partial Friend Class frmMain
 		graphicY = csgItem(Val(tbCSGIndex.Text)).csgBox.height
 		' The allowed height is 3-50. Out-of-range input resets to 3, the same default ClearFields
 		' uses.
-		If graphicY < 3 Or graphicY > 50 Or tbGHeight.Text = "" Then
-			csgItem(Val(tbCSGIndex.Text)).csgBox.height = 3
-			tbGHeight.Text = VB6.Format(3, "")
-			MsgBox("Invalid Height parameter for the Surround Graphic." & vbCrLf & "The allowed range is " & VB6.Format(3, "") & " to " & VB6.Format(50, ""), MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxHelp, "")
+		If graphicY < CSG_CSG_HEIGHT_MIN Or graphicY > CSG_CSG_HEIGHT_MAX Or tbGHeight.Text = "" Then
+			csgItem(Val(tbCSGIndex.Text)).csgBox.height = CSG_CSG_HEIGHT_MIN
+			tbGHeight.Text = VB6.Format(CSG_CSG_HEIGHT_MIN, "")
+			MsgBox("Invalid Height parameter for the Surround Graphic." & vbCrLf & "The allowed range is " & VB6.Format(CSG_CSG_HEIGHT_MIN, "") & " to " & VB6.Format(CSG_CSG_HEIGHT_MAX, ""), MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxHelp, "")
 		Else
 			frmCSG.DefInstance.ProcessSampleReceipt_Public()
 			' Valid input returns here. The lines below run only after a rejected value, to bring
@@ -200,16 +200,16 @@ Partial Friend Class frmMain
 		' The start limit is one less than the width limit for the pitch: 0-43 at normal pitch (44
 		' columns) and 0-55 when compressed (56).
 		If frmCSG.DefInstance.chkCompressed.CheckState = System.Windows.Forms.CheckState.Checked Then
-			start2 = 55
+			start2 = CSG_CSG_START_MAX_CMP
 		Else
-			start2 = 43
+			start2 = CSG_CSG_START_MAX_STD
 		End If
 		graphicX = csgItem(Val(tbCSGIndex.Text)).csgBox.start
-		If graphicX < 0 Or graphicX > start2 Or tbGStart.Text = "" Then
+		If graphicX < CSG_CSG_START_MIN Or graphicX > start2 Or tbGStart.Text = "" Then
 			' A rejected start resets to 15, matching the ClearFields default.
-			csgItem(Val(tbCSGIndex.Text)).csgBox.start = 15
-			tbGStart.Text = VB6.Format(15, "")
-			MsgBox("Invalid Start parameter for the Surround Graphic." & vbCrLf & "The allowed range is " & VB6.Format(0, "") & " to " & VB6.Format(start2, ""), MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxHelp, "")
+			csgItem(Val(tbCSGIndex.Text)).csgBox.start = CSG_CSG_START_DEF
+			tbGStart.Text = VB6.Format(CSG_CSG_START_DEF, "")
+			MsgBox("Invalid Start parameter for the Surround Graphic." & vbCrLf & "The allowed range is " & VB6.Format(CSG_CSG_START_MIN, "") & " to " & VB6.Format(start2, ""), MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxHelp, "")
 		Else
 			frmCSG.DefInstance.ProcessSampleReceipt_Public()
 			Exit Sub
@@ -237,15 +237,15 @@ Partial Friend Class frmMain
 		' The width range is 1-44 at normal pitch and 1-56 when compressed. It depends on the
 		' frmCSG checkbox, not on this form.
 		If frmCSG.DefInstance.chkCompressed.CheckState = System.Windows.Forms.CheckState.Checked Then
-			width2 = 56
+			width2 = CSG_CSG_WIDTH_MAX_CMP
 		Else
-			width2 = 44
+			width2 = CSG_CSG_WIDTH_MAX_STD
 		End If
 		graphicZ = csgItem(Val(tbCSGIndex.Text)).csgBox.width
-		If graphicZ < 1 Or graphicZ > width2 Or tbGWidth.Text = "" Then
-			csgItem(Val(tbCSGIndex.Text)).csgBox.width = 15
-			tbGWidth.Text = VB6.Format(15, "")
-			MsgBox("Invalid Width parameter for the Surround Graphic." & vbCrLf & "The allowed range is " & VB6.Format(1, "") & " to " & VB6.Format(width2, "") & " for the currently selected pitch.", MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxHelp, "")
+		If graphicZ < CSG_CSG_WIDTH_MIN Or graphicZ > width2 Or tbGWidth.Text = "" Then
+			csgItem(Val(tbCSGIndex.Text)).csgBox.width = CSG_CSG_WIDTH_DEF
+			tbGWidth.Text = VB6.Format(CSG_CSG_WIDTH_DEF, "")
+			MsgBox("Invalid Width parameter for the Surround Graphic." & vbCrLf & "The allowed range is " & VB6.Format(CSG_CSG_WIDTH_MIN, "") & " to " & VB6.Format(width2, "") & " for the currently selected pitch.", MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxHelp, "")
 		Else
 			frmCSG.DefInstance.ProcessSampleReceipt_Public()
 			Exit Sub

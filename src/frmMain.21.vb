@@ -42,12 +42,12 @@ Partial Friend Class frmMain
             csgItem(Val(tbCSGIndex.Text)).DSABox.Height = Val(tbTHeight.Text)
 
             ' Val stops at the first non-numeric character, so "12abc" is stored as 12 and passes.
-            If csgItem(Val(tbCSGIndex.Text)).DSABox.Height < 1 Or csgItem(Val(tbCSGIndex.Text)).DSABox.Height > 100 Or tbTHeight.Text = "" Then
-                csgItem(Val(tbCSGIndex.Text)).DSABox.Height = 1
+            If csgItem(Val(tbCSGIndex.Text)).DSABox.Height < CSG_DSA_HEIGHT_MIN Or csgItem(Val(tbCSGIndex.Text)).DSABox.Height > CSG_DSA_HEIGHT_MAX Or tbTHeight.Text = "" Then
+                csgItem(Val(tbCSGIndex.Text)).DSABox.Height = CSG_DSA_HEIGHT_MIN
                 ' Assigning Text raises TextChanged, which stores the value again and sets
                 ' mbNotSaved unless gbTBNoReentry is set.
-                tbTHeight.Text = VB6.Format(1, "")
-                MsgBox("Invalid Height parameter for the Data Surround Area." & vbCrLf & "The allowed range is " & VB6.Format(1, "") & " to " & VB6.Format(100, ""), MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
+                tbTHeight.Text = VB6.Format(CSG_DSA_HEIGHT_MIN, "")
+                MsgBox("Invalid Height parameter for the Data Surround Area." & vbCrLf & "The allowed range is " & VB6.Format(CSG_DSA_HEIGHT_MIN, "") & " to " & VB6.Format(CSG_DSA_HEIGHT_MAX, ""), MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
             Else
                 'Then validate that the height is buisness deluxe
                 frmCSG.DefInstance.ProcessSampleReceipt_Public()
@@ -98,16 +98,16 @@ Partial Friend Class frmMain
             Dim lLen As Short
             ' Compressed pitch allows Start 0 to 55; normal pitch allows 0 to 43.
             If frmCSG.DefInstance.chkCompressed.CheckState = 1 Then
-                lLen = 55
+                lLen = CSG_DSA_START_MAX_CMP
             Else
-                lLen = 43
+                lLen = CSG_DSA_START_MAX_STD
             End If
             ' Val("") is 0, which is a valid Start, so an empty box is caught only by the explicit
             ' Text check.
-            If csgItem(Val(tbCSGIndex.Text)).DSABox.Start < 0 Or csgItem(Val(tbCSGIndex.Text)).DSABox.Start > lLen Or tbTStart.Text = "" Then
-                csgItem(Val(tbCSGIndex.Text)).DSABox.Start = 0
-                tbTStart.Text = VB6.Format(0, "")
-                MsgBox("Invalid Start parameter for the Data Surround Area." & vbCrLf & "The allowed range is " & VB6.Format(0, "") & " to " & VB6.Format(lLen), MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
+            If csgItem(Val(tbCSGIndex.Text)).DSABox.Start < CSG_DSA_START_MIN Or csgItem(Val(tbCSGIndex.Text)).DSABox.Start > lLen Or tbTStart.Text = "" Then
+                csgItem(Val(tbCSGIndex.Text)).DSABox.Start = CSG_DSA_START_MIN
+                tbTStart.Text = VB6.Format(CSG_DSA_START_MIN, "")
+                MsgBox("Invalid Start parameter for the Data Surround Area." & vbCrLf & "The allowed range is " & VB6.Format(CSG_DSA_START_MIN, "") & " to " & VB6.Format(lLen), MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
             Else
                 '''''''''''
 
@@ -152,16 +152,16 @@ Partial Friend Class frmMain
             lRealWidth = csgItem(Val(tbCSGIndex.Text)).DSABox.Width
             ' Compressed pitch allows Width 1 to 56; normal pitch allows 1 to 44.
             If frmCSG.DefInstance.chkCompressed.CheckState = 1 Then
-                lLen = 56
+                lLen = CSG_DSA_WIDTH_MAX_CMP
             Else
-                lLen = 44
+                lLen = CSG_DSA_WIDTH_MAX_STD
             End If
-            If lRealWidth < 1 Or lRealWidth > lLen Or tbTWidth.Text = "" Then
+            If lRealWidth < CSG_DSA_WIDTH_MIN Or lRealWidth > lLen Or tbTWidth.Text = "" Then
                 ' 44 is within range for both pitches, so the reset value is valid whichever pitch
                 ' is checked.
-                csgItem(Val(tbCSGIndex.Text)).DSABox.Width = 44
-                tbTWidth.Text = VB6.Format(44, "")
-                MsgBox("Invalid Width parameter for the Data Surround Area." & vbCrLf & "The allowed range is " & VB6.Format(1, "") & " to " & VB6.Format(lLen) & " for the currently selected pitch.", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
+                csgItem(Val(tbCSGIndex.Text)).DSABox.Width = CSG_DSA_WIDTH_MAX_STD
+                tbTWidth.Text = VB6.Format(CSG_DSA_WIDTH_MAX_STD, "")
+                MsgBox("Invalid Width parameter for the Data Surround Area." & vbCrLf & "The allowed range is " & VB6.Format(CSG_DSA_WIDTH_MIN, "") & " to " & VB6.Format(lLen) & " for the currently selected pitch.", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxHelp, "")
             Else
                 'Then validate that the Width is buisness deluxe
                 frmCSG.DefInstance.ProcessSampleReceipt_Public()

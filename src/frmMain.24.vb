@@ -26,37 +26,37 @@ Partial Friend Class frmMain
             idx = i
 
             x = csgItem(i).dsaBox.start
-            If x < 0 Then
-                Call MsgBox("Invalid Start parameter for the Data Surround Area on Trigger #" & VB6.Format(i) & "." & vbCrLf & "The allowed range is " & VB6.Format(CShort(0)) & " to " & VB6.Format(CShort(43)) & " for standard pitch, and" & vbCrLf & VB6.Format(CShort(0)) & " to " & VB6.Format(CShort(55)) & " for compressed pitch." & vbCrLf & "**This trigger will NOT be saved.**", MsgBoxStyle.MsgBoxHelp + MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
+            If x < CSG_DSA_START_MIN Then
+                Call MsgBox("Invalid Start parameter for the Data Surround Area on Trigger #" & VB6.Format(i) & "." & vbCrLf & "The allowed range is " & VB6.Format(CSG_DSA_START_MIN) & " to " & VB6.Format(CSG_DSA_START_MAX_STD) & " for standard pitch, and" & vbCrLf & VB6.Format(CSG_DSA_START_MIN) & " to " & VB6.Format(CSG_DSA_START_MAX_CMP) & " for compressed pitch." & vbCrLf & "**This trigger will NOT be saved.**", MsgBoxStyle.MsgBoxHelp + MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
                 ' Validation failures exit with the result still True, so the caller moves on to
                 ' the next trigger and only this one is left out of the file.
                 Exit Function
             End If
             w = csgItem(i).dsaBox.width
-            If w < 1 Then
-                Call MsgBox("Invalid Width parameter for the Data Surround Area on Trigger #" & VB6.Format(i) & "." & vbCrLf & "The allowed range is " & VB6.Format(CShort(1)) & " to " & VB6.Format(CShort(44)) & " for standard pitch, and" & vbCrLf & VB6.Format(CShort(1)) & " to " & VB6.Format(CShort(56)) & " for compressed pitch." & vbCrLf & "**This trigger will NOT be saved.**", MsgBoxStyle.MsgBoxHelp + MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
+            If w < CSG_DSA_WIDTH_MIN Then
+                Call MsgBox("Invalid Width parameter for the Data Surround Area on Trigger #" & VB6.Format(i) & "." & vbCrLf & "The allowed range is " & VB6.Format(CSG_DSA_WIDTH_MIN) & " to " & VB6.Format(CSG_DSA_WIDTH_MAX_STD) & " for standard pitch, and" & vbCrLf & VB6.Format(CSG_DSA_WIDTH_MIN) & " to " & VB6.Format(CSG_DSA_WIDTH_MAX_CMP) & " for compressed pitch." & vbCrLf & "**This trigger will NOT be saved.**", MsgBoxStyle.MsgBoxHelp + MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
                 Exit Function
             End If
             y = csgItem(i).dsaBox.height
             ' Heights are checked at both ends, starts and widths only at the low end.
-            If y < 1 Or y > 100 Then
-                Call MsgBox("Invalid Height parameter for the Data Surround Area on Trigger #" & VB6.Format(i) & "." & vbCrLf & "The allowed range is " & VB6.Format(CShort(1)) & " to " & VB6.Format(CShort(100)) & vbCrLf & "**This trigger will NOT be saved.**", MsgBoxStyle.MsgBoxHelp + MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
+            If y < CSG_DSA_HEIGHT_MIN Or y > CSG_DSA_HEIGHT_MAX Then
+                Call MsgBox("Invalid Height parameter for the Data Surround Area on Trigger #" & VB6.Format(i) & "." & vbCrLf & "The allowed range is " & VB6.Format(CSG_DSA_HEIGHT_MIN) & " to " & VB6.Format(CSG_DSA_HEIGHT_MAX) & vbCrLf & "**This trigger will NOT be saved.**", MsgBoxStyle.MsgBoxHelp + MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
                 Exit Function
             End If
             'get the start of the csg box
             x = csgItem(i).csgBox.start
-            If (x < 0) Then
-                Call MsgBox("Invalid Start parameter for the Surround Graphic on Trigger #" & VB6.Format(i) & "." & vbCrLf & "The allowed range is " & VB6.Format(CShort(0)) & " to " & VB6.Format(CShort(43)) & " for standard pitch, and" & vbCrLf & VB6.Format(CShort(0)) & " to " & VB6.Format(CShort(55)) & " for compressed pitch." & vbCrLf & "**This trigger will NOT be saved.**", MsgBoxStyle.MsgBoxHelp + MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
+            If (x < CSG_CSG_START_MIN) Then
+                Call MsgBox("Invalid Start parameter for the Surround Graphic on Trigger #" & VB6.Format(i) & "." & vbCrLf & "The allowed range is " & VB6.Format(CSG_CSG_START_MIN) & " to " & VB6.Format(CSG_CSG_START_MAX_STD) & " for standard pitch, and" & vbCrLf & VB6.Format(CSG_CSG_START_MIN) & " to " & VB6.Format(CSG_CSG_START_MAX_CMP) & " for compressed pitch." & vbCrLf & "**This trigger will NOT be saved.**", MsgBoxStyle.MsgBoxHelp + MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
                 Exit Function
             End If
             w = csgItem(i).csgBox.width
-            If w < 1 Then
-                Call MsgBox("Invalid Width parameter for the Surround Graphic on Trigger #" & VB6.Format(i) & "." & vbCrLf & "The allowed range is " & VB6.Format(CShort(1)) & " to " & VB6.Format(CShort(44)) & " for standard pitch, and" & vbCrLf & VB6.Format(CShort(1)) & " to " & VB6.Format(CShort(56)) & " for compressed pitch." & vbCrLf & "**This trigger will NOT be saved.**", MsgBoxStyle.MsgBoxHelp + MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
+            If w < CSG_CSG_WIDTH_MIN Then
+                Call MsgBox("Invalid Width parameter for the Surround Graphic on Trigger #" & VB6.Format(i) & "." & vbCrLf & "The allowed range is " & VB6.Format(CSG_CSG_WIDTH_MIN) & " to " & VB6.Format(CSG_CSG_WIDTH_MAX_STD) & " for standard pitch, and" & vbCrLf & VB6.Format(CSG_CSG_WIDTH_MIN) & " to " & VB6.Format(CSG_CSG_WIDTH_MAX_CMP) & " for compressed pitch." & vbCrLf & "**This trigger will NOT be saved.**", MsgBoxStyle.MsgBoxHelp + MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
                 Exit Function
             End If
             y = csgItem(i).csgBox.height
-            If y < 3 Or y > 50 Then
-                Call MsgBox("Invalid Height parameter for the Surround Graphic on Trigger #" & VB6.Format(i) & "." & vbCrLf & "The allowed range is " & VB6.Format(CShort(3)) & " to " & VB6.Format(CShort(50)) & vbCrLf & "**This trigger will NOT be saved.**", MsgBoxStyle.MsgBoxHelp + MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
+            If y < CSG_CSG_HEIGHT_MIN Or y > CSG_CSG_HEIGHT_MAX Then
+                Call MsgBox("Invalid Height parameter for the Surround Graphic on Trigger #" & VB6.Format(i) & "." & vbCrLf & "The allowed range is " & VB6.Format(CSG_CSG_HEIGHT_MIN) & " to " & VB6.Format(CSG_CSG_HEIGHT_MAX) & vbCrLf & "**This trigger will NOT be saved.**", MsgBoxStyle.MsgBoxHelp + MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
                 Exit Function
             End If
 
