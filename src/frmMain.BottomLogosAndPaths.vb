@@ -518,8 +518,8 @@ NoLogoEzOnTabThree:
 			cmdGetBLFile0.Enabled = True
 			' Every bottom logo checkbox writes these same values into the one shared
 			' bottomLogoRecord.
-			bottomLogoRecord.s = 48
-			bottomLogoRecord.p = 160
+			bottomLogoRecord.s = BL_PARAM_S
+			bottomLogoRecord.p = BL_PARAM_P
 		Else
 			' Clearing the text fires tbBLFile0_TextChanged, which marks the file unsaved and
 			' makes imBL0 visible, so the image has to be hidden after this line, not before.
@@ -538,8 +538,8 @@ NoLogoEzOnTabThree:
 		If chkBL1.Checked Then
 			tbBLFile1.Enabled = True
 			cmdGetBLFile1.Enabled = True
-			bottomLogoRecord.s = 48
-			bottomLogoRecord.p = 160
+			bottomLogoRecord.s = BL_PARAM_S
+			bottomLogoRecord.p = BL_PARAM_P
 		Else
 			tbBLFile1.Text = ""
 			imBL1.Visible = False
@@ -556,8 +556,8 @@ NoLogoEzOnTabThree:
 		If chkBL2.Checked Then
 			tbBLFile2.Enabled = True
 			cmdGetBLFile2.Enabled = True
-			bottomLogoRecord.s = 48
-			bottomLogoRecord.p = 160
+			bottomLogoRecord.s = BL_PARAM_S
+			bottomLogoRecord.p = BL_PARAM_P
 		Else
 			tbBLFile2.Text = ""
 			imBL2.Visible = False
@@ -574,8 +574,8 @@ NoLogoEzOnTabThree:
 		If chkBL3.Checked Then
 			tbBLFile3.Enabled = True
 			cmdGetBLFile3.Enabled = True
-			bottomLogoRecord.s = 48
-			bottomLogoRecord.p = 160
+			bottomLogoRecord.s = BL_PARAM_S
+			bottomLogoRecord.p = BL_PARAM_P
 		Else
 			tbBLFile3.Text = ""
 			imBL3.Visible = False
@@ -592,8 +592,8 @@ NoLogoEzOnTabThree:
 		If chkBL4.Checked Then
 			tbBLFile4.Enabled = True
 			cmdGetBLFile4.Enabled = True
-			bottomLogoRecord.s = 48
-			bottomLogoRecord.p = 160
+			bottomLogoRecord.s = BL_PARAM_S
+			bottomLogoRecord.p = BL_PARAM_P
 		Else
 			tbBLFile4.Text = ""
 			imBL4.Visible = False
@@ -610,8 +610,8 @@ NoLogoEzOnTabThree:
 		If chkBL5.Checked Then
 			tbBLFile5.Enabled = True
 			cmdGetBLFile5.Enabled = True
-			bottomLogoRecord.s = 48
-			bottomLogoRecord.p = 160
+			bottomLogoRecord.s = BL_PARAM_S
+			bottomLogoRecord.p = BL_PARAM_P
 		Else
 			tbBLFile5.Text = ""
 			imBL5.Visible = False
@@ -628,8 +628,8 @@ NoLogoEzOnTabThree:
 		If chkBL6.Checked Then
 			tbBLFile6.Enabled = True
 			cmdGetBLFile6.Enabled = True
-			bottomLogoRecord.s = 48
-			bottomLogoRecord.p = 160
+			bottomLogoRecord.s = BL_PARAM_S
+			bottomLogoRecord.p = BL_PARAM_P
 		Else
 			tbBLFile6.Text = ""
 			imBL6.Visible = False
@@ -646,8 +646,8 @@ NoLogoEzOnTabThree:
 		If chkBL7.Checked Then
 			tbBLFile7.Enabled = True
 			cmdGetBLFile7.Enabled = True
-			bottomLogoRecord.s = 48
-			bottomLogoRecord.p = 160
+			bottomLogoRecord.s = BL_PARAM_S
+			bottomLogoRecord.p = BL_PARAM_P
 		Else
 			tbBLFile7.Text = ""
 			imBL7.Visible = False
@@ -664,8 +664,8 @@ NoLogoEzOnTabThree:
 		If chkBL8.Checked Then
 			tbBLFile8.Enabled = True
 			cmdGetBLFile8.Enabled = True
-			bottomLogoRecord.s = 48
-			bottomLogoRecord.p = 160
+			bottomLogoRecord.s = BL_PARAM_S
+			bottomLogoRecord.p = BL_PARAM_P
 		Else
 			tbBLFile8.Text = ""
 			imBL8.Visible = False
@@ -682,8 +682,8 @@ NoLogoEzOnTabThree:
 		If chkBL9.Checked Then
 			tbBLFile9.Enabled = True
 			cmdGetBLFile9.Enabled = True
-			bottomLogoRecord.s = 48
-			bottomLogoRecord.p = 160
+			bottomLogoRecord.s = BL_PARAM_S
+			bottomLogoRecord.p = BL_PARAM_P
 		Else
 			tbBLFile9.Text = ""
 			imBL9.Visible = False

@@ -185,8 +185,8 @@ ErrorHandler:
 
       ' Turning the logo on always resets the record to these starting values, dropping earlier
       ' adjustments.
-      bottomLogoRecord.s = 48
-      bottomLogoRecord.p = 160
+      bottomLogoRecord.s = BL_PARAM_S
+      bottomLogoRecord.p = BL_PARAM_P
       ' the starting point for the calculated value
 
       mbNotSaved = True
@@ -454,9 +454,9 @@ ErrorHandler:
       imRL.Enabled = True
 
       ' Turning the logo on always resets these three fields to their starting values.
-      ribbonLogoRecord.s = 1
-      ribbonLogoRecord.r = 7
-      ribbonLogoRecord.t = 1
+      ribbonLogoRecord.s = RL_PARAM_S
+      ribbonLogoRecord.r = RL_PARAM_R
+      ribbonLogoRecord.t = RL_PARAM_T
       ' the starting point for the calculated value
 
       mbNotSaved = True
@@ -571,8 +571,8 @@ ErrorHandler:
       imTL.Enabled = True
 
       ' Turning the logo on always resets the record to these starting values.
-      topLogoRecord.s = 50
-      topLogoRecord.p = 48
+      topLogoRecord.s = TL_PARAM_S
+      topLogoRecord.p = TL_PARAM_P
       mbNotSaved = True
       UpdateFileReferenceList()
 
@@ -611,12 +611,12 @@ ErrorHandler:
       trackbarWMShadeVal.Enabled = True
       ' The shade resets to 70 on each enable; the value must lie within the track bar's Minimum
       ' and Maximum or the assignment throws.
-      trackbarWMShadeVal.Value = 70
+      trackbarWMShadeVal.Value = WM_SHADE_VAL
       imWM.Enabled = True
 
       ' Turning the logo on always resets the record to these starting values.
-      watermarkLogoRecord.s = 50
-      watermarkLogoRecord.r = 25
+      watermarkLogoRecord.s = WM_PARAM_S
+      watermarkLogoRecord.r = WM_PARAM_R
       mbNotSaved = True
       UpdateFileReferenceList()
 

@@ -181,20 +181,20 @@ ContinueLoading:
 		
 		
 		'set base logos
-		topLogoRecord.s = 50
-		topLogoRecord.p = 48
+		topLogoRecord.s = TL_PARAM_S
+		topLogoRecord.p = TL_PARAM_P
 		topLogoRecord.printSpeed = 0
 		
-		bottomLogoRecord.s = 48
-		bottomLogoRecord.p = 160
+		bottomLogoRecord.s = BL_PARAM_S
+		bottomLogoRecord.p = BL_PARAM_P
 		bottomLogoRecord.printSpeed = 0
 		
-		watermarkLogoRecord.s = 50
-		watermarkLogoRecord.r = 25
+		watermarkLogoRecord.s = WM_PARAM_S
+		watermarkLogoRecord.r = WM_PARAM_R
 		
-		ribbonLogoRecord.s = 1
-		ribbonLogoRecord.r = 7
-		ribbonLogoRecord.t = 1
+		ribbonLogoRecord.s = RL_PARAM_S
+		ribbonLogoRecord.r = RL_PARAM_R
+		ribbonLogoRecord.t = RL_PARAM_T
 		
 		On Error Resume Next
 		v = GetCommandLine(Nothing)

@@ -211,8 +211,8 @@ Partial Friend Class frmMain
 					' A zero pair selects the defaults s=50, p=48 and speed 0. Otherwise the first
 					' byte carries an offset of 100, so byte 150 gives s=50.
 					If cmd(j + 4) = 0 And cmd(j + 5) = 0 Then 
-                        topLogoRecord.s = 50
-                        topLogoRecord.p = 48
+                        topLogoRecord.s = TL_PARAM_S
+                        topLogoRecord.p = TL_PARAM_P
                         topLogoRecord.printSpeed = 0
 					Else
                         topLogoRecord.s = cmd(j + 4) - 100
@@ -223,8 +223,8 @@ Partial Friend Class frmMain
 
                 ElseIf cmdStr.indexOf("1F 03 16 37") > -1 Then
                     If cmd(j + 6) = 0 And cmd(j + 7) = 0 Then
-                        bottomLogoRecord.s = 48
-                        bottomLogoRecord.p = 160
+                        bottomLogoRecord.s = BL_PARAM_S
+                        bottomLogoRecord.p = BL_PARAM_P
                         bottomLogoRecord.printSpeed = 0
                     Else
                         bottomLogoRecord.s = cmd(j + 6)
@@ -240,8 +240,8 @@ Partial Friend Class frmMain
                     Exit For
 				ElseIf (cmdLen - j) >= 5 And cmd(j) = 31 And cmd(j + 1) = 3 And cmd(j + 2) = 22 And cmd(j + 3) = 2 Then 
 					If cmd(j + 4) = 0 And cmd(j + 5) = 0 Then 
-                        watermarkLogoRecord.s = 50
-                        watermarkLogoRecord.r = 25
+                        watermarkLogoRecord.s = WM_PARAM_S
+                        watermarkLogoRecord.r = WM_PARAM_R
 					Else
                         watermarkLogoRecord.s = cmd(j + 4)
                         watermarkLogoRecord.r = cmd(j + 5)
@@ -250,9 +250,9 @@ Partial Friend Class frmMain
 					Exit For
 				ElseIf (cmdLen - j) >= 6 And cmd(j) = 31 And cmd(j + 1) = 3 And cmd(j + 2) = 22 And cmd(j + 3) = 3 Then 
 					If cmd(j + 4) = 0 And cmd(j + 5) = 0 Then 
-                        ribbonLogoRecord.s = 1
-                        ribbonLogoRecord.r = 7
-                        ribbonLogoRecord.t = 1
+                        ribbonLogoRecord.s = RL_PARAM_S
+                        ribbonLogoRecord.r = RL_PARAM_R
+                        ribbonLogoRecord.t = RL_PARAM_T
 					Else
                         ribbonLogoRecord.s = cmd(j + 4)
                         ribbonLogoRecord.r = cmd(j + 5)

@@ -369,7 +369,7 @@ Partial Friend Class frmMain
 		tbWMFile.Text = ""
 		tbRLFile.Text = ""
 		' The label is not bound to the trackbar and must be updated by hand.
-		trackbarWMShadeVal.Value = 70
+		trackbarWMShadeVal.Value = WM_SHADE_VAL
 		Me.lbShadeVal.Text = CStr(trackbarWMShadeVal.Value)
 		
 		For i = 0 To 1
