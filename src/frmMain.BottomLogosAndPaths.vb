@@ -733,9 +733,9 @@ NoLogoEzOnTabThree:
             ' and anything above goes down by one, for example 140 becomes 139. Nothing moves
             ' unless BuildFCGObject returns True.
             If tbFCGIndex.Text = "" Then
-                tbFCGIndex.Text = VB6.Format(CShort(138), "")
-            ElseIf Val(tbFCGIndex.Text) <= 138 Then
-                tbFCGIndex.Text = VB6.Format(CShort(138), "")
+                tbFCGIndex.Text = VB6.Format(FCG_INDEX_MIN, "")
+            ElseIf Val(tbFCGIndex.Text) <= FCG_INDEX_MIN Then
+                tbFCGIndex.Text = VB6.Format(FCG_INDEX_MIN, "")
             Else
                 tbFCGIndex.Text = VB6.Format(Val(tbFCGIndex.Text) - 1, "")
             End If

@@ -14,9 +14,9 @@ Partial Friend Class frmMain
 	Private Sub cmdNextFCGTrig_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdNextFCGTrig.Click
 		If BuildFCGObject() = True Then
 			If tbFCGIndex.Text = "" Then
-				tbFCGIndex.Text = VB6.Format(138, "")
-			ElseIf Val(tbFCGIndex.Text) >= 237 Then 
-				tbFCGIndex.Text = VB6.Format(237, "")
+				tbFCGIndex.Text = VB6.Format(FCG_INDEX_MIN, "")
+			ElseIf Val(tbFCGIndex.Text) >= FCG_INDEX_MAX Then 
+				tbFCGIndex.Text = VB6.Format(FCG_INDEX_MAX, "")
 			Else
 				tbFCGIndex.Text = VB6.Format(Val(tbFCGIndex.Text) + 1, "")
 			End If
@@ -397,9 +397,9 @@ ErrSection:
     Private Sub cmdPrevRCGTrig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrevRCGTrig.Click
         If BuildRCGObject() = True Then
             If tbRCGIndex.Text = "" Then
-                tbRCGIndex.Text = VB6.Format(138, "")
-            ElseIf Val(tbRCGIndex.Text) <= 138 Then 
-                tbRCGIndex.Text = VB6.Format(138, "")
+                tbRCGIndex.Text = VB6.Format(RCG_INDEX_MIN, "")
+            ElseIf Val(tbRCGIndex.Text) <= RCG_INDEX_MIN Then 
+                tbRCGIndex.Text = VB6.Format(RCG_INDEX_MIN, "")
             Else
                 tbRCGIndex.Text = VB6.Format(Val(tbRCGIndex.Text) - 1, "")
             End If
@@ -412,9 +412,9 @@ ErrSection:
     Private Sub cmdNextRCGTrig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNextRCGTrig.Click
         If BuildRCGObject() = True Then
             If tbRCGIndex.Text = "" Then
-                tbRCGIndex.Text = VB6.Format(138, "")
-            ElseIf Val(tbRCGIndex.Text) >= 237 Then 
-                tbRCGIndex.Text = VB6.Format(237, "")
+                tbRCGIndex.Text = VB6.Format(RCG_INDEX_MIN, "")
+            ElseIf Val(tbRCGIndex.Text) >= RCG_INDEX_MAX Then 
+                tbRCGIndex.Text = VB6.Format(RCG_INDEX_MAX, "")
             Else
                 tbRCGIndex.Text = VB6.Format(Val(tbRCGIndex.Text) + 1, "")
             End If

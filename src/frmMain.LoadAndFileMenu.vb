@@ -246,10 +246,10 @@ ContinueLoading:
 		tbCSGIndex.Text = VB6.Format(16, "")
 		Call UpdateCSGFields()
 		
-		tbRCGIndex.Text = VB6.Format(138, "")
+		tbRCGIndex.Text = VB6.Format(RCG_INDEX_MIN, "")
 		Call UpdateRCGFields()
 		
-		tbFCGIndex.Text = VB6.Format(138, "")
+		tbFCGIndex.Text = VB6.Format(FCG_INDEX_MIN, "")
 		Call UpdateFCGFields()
 		
 		tbLCIndex.Text = VB6.Format(192, "")

@@ -515,11 +515,11 @@ CheckCSGTrig1Error:
         ' Only items 138 to 237 with a file name are added, 100 slots at most, so the list holds
         ' between 13 and 113 entries.
         If financial_version Then
-            For x = 138 To 237
+            For x = FCG_INDEX_MIN To FCG_INDEX_MAX
                 If fcgItem(x).FileName <> "" Then lbFileRef.Items.Add(fcgItem(x).FileName)
             Next x
         Else    'retail version
-            For x = 138 To 237
+            For x = RCG_INDEX_MIN To RCG_INDEX_MAX
                 If rcgItem(x).FileName <> "" Then lbFileRef.Items.Add(rcgItem(x).FileName)
             Next x
         End If

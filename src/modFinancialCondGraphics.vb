@@ -8,7 +8,7 @@ Module modFinancialCondGraphics
     ''' </summary>
     Public Sub ClearFCG()
         Dim iSub As Short
-        For iSub = 138 To 237
+        For iSub = FCG_INDEX_MIN To FCG_INDEX_MAX
             fcgItem(iSub).FileName = ""
             fcgItem(iSub).totalEnable = False
             fcgItem(iSub).totalType = 0
@@ -32,7 +32,7 @@ Module modFinancialCondGraphics
 
         ' UpdateFCGFields reads the slot number back from this box, so it must be set before the
         ' call below.
-        frmMain.DefInstance.tbFCGIndex.Text = VB6.Format(CShort(138), "")
+        frmMain.DefInstance.tbFCGIndex.Text = VB6.Format(FCG_INDEX_MIN, "")
 
         UpdateFCGFields()
     End Sub
@@ -253,7 +253,7 @@ Module modFinancialCondGraphics
 
         checkForFCGSelected = False
 
-        For i = 138 To 237
+        For i = FCG_INDEX_MIN To FCG_INDEX_MAX
             Dim Afile As System.IO.FileInfo
             ' Cleared first so a flag left from an earlier save cannot survive a slot that no
             ' longer qualifies.
@@ -304,7 +304,7 @@ checkForFCGSelected_Error:
         FF.WriteLine("")
         FF.WriteLine("' Financial Conditional Graphics")
 
-        For CurrentFCG = 138 To 237
+        For CurrentFCG = FCG_INDEX_MIN To FCG_INDEX_MAX
             If fcgItem(CurrentFCG).fcgValid = True Then
                 ' The error path returns the count of slots written before the failing one.
                 FCGValue = WriteFinancialConditionalGraphics

@@ -27,7 +27,7 @@ Module modRetailConditionalGraphics
 		
 		FF.WriteLine("")
 		FF.WriteLine("' Retail Conditional Graphics")
-		For s = 138 To 237
+		For s = RCG_INDEX_MIN To RCG_INDEX_MAX
 			If rcgItem(s).rcgValid Then
 				i = WriteRetailConditionalGraphics
                 ' MgrRecieptDetails.cs lines 10194 - 10220
@@ -62,7 +62,7 @@ Err1:
 		
 		Dim s As Short
 		
-		For s = 138 To 237
+		For s = RCG_INDEX_MIN To RCG_INDEX_MAX
 			rcgItem(s).FileName = ""
 			rcgItem(s).totalEnable = False
 			rcgItem(s).totalText = ""
@@ -82,7 +82,7 @@ Err1:
 		
 		' The index box must be set before UpdateRCGFields runs, because that routine reads the
 		' slot number back from this box.
-		frmMain.DefInstance.tbRCGIndex.Text = VB6.Format(138)
+		frmMain.DefInstance.tbRCGIndex.Text = VB6.Format(RCG_INDEX_MIN)
 		UpdateRCGFields()
 		
 	End Sub
@@ -259,7 +259,7 @@ Err1:
         On Error GoTo Err1
 
         ' start at the first RCG slot.  go through all rcg slots still in use.  end when it gets to the end of the array.
-        For s = 138 To 237
+        For s = RCG_INDEX_MIN To RCG_INDEX_MAX
 
             ' assume no rcg is valid until you find out otherwise
             rcgItem(s).rcgValid = False

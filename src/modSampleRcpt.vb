@@ -357,7 +357,7 @@ ErrHandler:
 		f.WriteLine("[TEXT] ")
 		' Conditional graphic entries run from 138 to 237, which is 100 slots. Only entries
 		' flagged valid are listed.
-		For i = 138 To 237
+		For i = RCG_INDEX_MIN To RCG_INDEX_MAX
 			If rcgItem(i).rcgValid Then
 				f.WriteLine("[TEXT]  -Graphic #" & i & " has the following parameters:")
 				
@@ -410,7 +410,7 @@ ErrHandler:
 		f.WriteLine("[TEXT]  text, then lines will be printed to cause")
 		f.WriteLine("[TEXT]  the graphic to print.")
 		f.WriteLine("[TEXT] ")
-		For i = 138 To 237
+		For i = FCG_INDEX_MIN To FCG_INDEX_MAX
 			If fcgItem(i).fcgValid Then
 				f.WriteLine("[TEXT]  -Graphic #" & i & " has the following parameters:")
 				

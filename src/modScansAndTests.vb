@@ -240,7 +240,7 @@ readScanError:
         atLeastOnePrintedFlag = True
         ' Items 138 through 237 (100 entries) are written in index order. Every index is below
         ' 256, so Hex2(lineCnt) fills a single byte line.
-        For lineCnt = 138 To 237
+        For lineCnt = RCG_INDEX_MIN To RCG_INDEX_MAX
             If rcgItem(lineCnt).rcgValid And rcgItem(lineCnt).totalEnable Then
                 ' The flag starts True and is cleared once the header comment is written. The
                 ' header therefore appears once, and only if at least one item qualifies.
@@ -422,7 +422,7 @@ readRCGTestError:
 
         WriteRCGTests = True
         On Error GoTo WriteRCGTests_Error
-        For lineCnt = 138 To 237
+        For lineCnt = RCG_INDEX_MIN To RCG_INDEX_MAX
             If rcgItem(lineCnt).rcgValid Then
                 ' Both flags are reset for each item, so an EOD comment or a skip from an earlier
                 ' item does not carry over.
@@ -722,7 +722,7 @@ readScanError:
         '[TEXT] scan format
         '[HEX] 00
         atLeastOnePrintedFlag = True
-        For lineCnt = 138 To 237
+        For lineCnt = FCG_INDEX_MIN To FCG_INDEX_MAX
             If fcgItem(lineCnt).fcgValid Then
                 If atLeastOnePrintedFlag Then
                     s.WriteLine("' Define scans for total")
@@ -962,7 +962,7 @@ readFCGTestError:
 
         WriteFCGTests = True
         On Error GoTo WriteFCGTestsError
-        For lineCnt = 138 To 237
+        For lineCnt = FCG_INDEX_MIN To FCG_INDEX_MAX
             If fcgItem(lineCnt).fcgValid Then
                 atLeastOnePrintedFlag = True
                 ' scans for constant lines
