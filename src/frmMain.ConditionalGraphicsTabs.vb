@@ -317,8 +317,7 @@ ErrSection:
 		' The odd/even flag follows the day of the year. January 3 is day 3 (odd). March 1 is day
 		' 61 (odd) in a leap year and day 60 (even) otherwise. December 31 of a non-leap year
 		' (365) and January 1 (1) are both odd.
-		Dim testVar As Object = calendarFCG1.SelectionEnd.DayOfYear
-		If testVar Mod 2 > 0 Then
+		If calendarFCG1.SelectionEnd.DayOfYear Mod 2 > 0 Then
 			fcgItem(Val(tbFCGIndex.Text)).eod_oddDay = True
 		Else
 			
