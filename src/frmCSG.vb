@@ -916,12 +916,12 @@ RESPONSE_EXIT:
                 If ellipse_height <> 0 And ellipse_width <> 0 Then
                     If ellipse_height / ellipse_width <= 1 Then
                         'The ellipse_width is the smaller dimension.
-                        dimension = New Rectangle(0, 0, Me.Width, Me.Height)
+                        dimension = New Rectangle(CInt(x - ellipse_width), CInt(y - ellipse_height), CInt(ellipse_width * 2), CInt(ellipse_height * 2))
                         csgBox = dimension
                         g.DrawEllipse(pen1, csgBox)
                     Else
                         'The ellipse_height is the smaller dimension.
-                        dimension = New Rectangle(0, 0, Me.Width, Me.Height)
+                        dimension = New Rectangle(CInt(x - ellipse_width), CInt(y - ellipse_height), CInt(ellipse_width * 2), CInt(ellipse_height * 2))
                         csgBox = dimension
                         g.DrawEllipse(pen1, csgBox)
                     End If
@@ -938,9 +938,9 @@ RESPONSE_EXIT:
                     Radius = System.Math.Abs(yCSGG2 - yCSGG1) / 2
                     If xCSGG1 < xCSGG2 Then x = xCSGG1 + Radius Else x = xCSGG2 + Radius
                     If yCSGG1 < yCSGG2 Then y = yCSGG1 + Radius Else y = yCSGG2 + Radius
-                    dimension = New Rectangle(0, 0, Me.Width, Me.Height)
+                    dimension = New Rectangle(CInt(x - Radius), CInt(y - Radius), CInt(Radius * 2), CInt(Radius * 2))
                     csgBox = dimension
-                    g.DrawEllipse(pen1, csgBox) 'Draws the left half of the stadium
+                    g.DrawArc(pen1, csgBox, 90, 180) 'Draws the left half of the stadium
 
                     If xCSGG1 < xCSGG2 Then
                         x = xCSGG2 - Radius
@@ -948,9 +948,9 @@ RESPONSE_EXIT:
                         x = xCSGG1 - Radius
                     End If
                     If yCSGG1 < yCSGG2 Then y = yCSGG1 + Radius Else y = yCSGG2 + Radius
-                    dimension = New Rectangle(0, 0, Me.Width, Me.Height)
+                    dimension = New Rectangle(CInt(x - Radius), CInt(y - Radius), CInt(Radius * 2), CInt(Radius * 2))
                     csgBox = dimension
-                    g.DrawEllipse(pen1, csgBox) 'Draws the right half of the stadium
+                    g.DrawArc(pen1, csgBox, 270, 180) 'Draws the right half of the stadium
 
 
                     If xCSGG1 < xCSGG2 Then
@@ -984,13 +984,13 @@ RESPONSE_EXIT:
                     Radius = System.Math.Abs(xCSGG2 - xCSGG1) / 2
                     If xCSGG1 < xCSGG2 Then x = xCSGG1 + Radius Else x = xCSGG2 + Radius
                     If yCSGG1 < yCSGG2 Then y = yCSGG1 + Radius Else y = yCSGG2 + Radius
-                    dimension = New Rectangle(0, 0, Me.Width, Me.Height)
+                    dimension = New Rectangle(CInt(x - Radius), CInt(y - Radius), CInt(Radius * 2), CInt(Radius * 2))
                     csgBox = dimension
                     g.DrawEllipse(pen1, csgBox)
 
                     If xCSGG1 < xCSGG2 Then x = xCSGG1 + Radius Else x = xCSGG2 + Radius
                     If yCSGG1 < yCSGG2 Then y = yCSGG2 - Radius Else y = yCSGG1 - Radius
-                    dimension = New Rectangle(0, 0, Me.Width, Me.Height)
+                    dimension = New Rectangle(CInt(x - Radius), CInt(y - Radius), CInt(Radius * 2), CInt(Radius * 2))
                     csgBox = dimension
                     g.DrawEllipse(pen1, csgBox)
 
@@ -1260,7 +1260,9 @@ FUNCTION_END:
             f1 = f1 & "N"
         End If
         f1 = f1 & ".bmp"
-        Dim snapshot As System.Drawing.Image
+        ' The drawing goes straight to the window, so the snapshot is copied from the screen.
+        Dim snapshot As New System.Drawing.Bitmap(Me.ClientSize.Width, Me.ClientSize.Height)
+        Graphics.FromImage(snapshot).CopyFromScreen(Me.PointToScreen(Point.Empty), Point.Empty, Me.ClientSize)
         snapshot.Save(f1, System.Drawing.Imaging.ImageFormat.Bmp)
     End Sub
 

@@ -47,9 +47,8 @@ Friend Class frmLCOptions
 		
 		ApplyChanges = True
 		
-		' Starts from zero, so any option bit not written below is cleared. With the margin
-		' message off on the main form, bits 0-2 always end up clear.
-		bytLegacyOptionsLB = 0
+		' Each option bit written below is set or cleared in place. The others, and bits 0-2 while
+		' the margin message is off on the main form, keep their stored value.
 		
 		' Top logo fields are checked and stored only while the top logo is enabled on the main
 		' form. Otherwise the typed text is ignored.

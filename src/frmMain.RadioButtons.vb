@@ -282,9 +282,7 @@ CheckCSGTrig1Error:
             csgItem(Val(tbCSGIndex.Text)).type = 2
             Type3Enable(False)
             If Not tbCSGTrigger.Enabled Then
-                ' Checking rbCSGMode1 here runs its handler, which sets mode 1 on this item and,
-                ' because Trig2 is checked, selects Trig1 again.
-                rbCSGMode1.Checked = True
+                ' Trigger 3 used modes 3 and 4 as trigger 2 does, so its mode is kept.
                 lblTrigString.Enabled = True
                 tbCSGTrigger.Enabled = True
             End If

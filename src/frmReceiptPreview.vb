@@ -582,6 +582,8 @@ Friend Class frmReceiptPreview
         PictureBox4.Image = ImageToWatermark
         G.Dispose()
         G1.Dispose()
+        ' Released so the next reload can write WM.bmp again.
+        wmImage.Dispose()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -710,14 +710,15 @@ ErrHandler:
 		Dim Res As String
 		
 		JJ = strInput
+		RemoveQuotes = JJ
 		
 		' Asc raises an error on an empty string, so empty input goes to the handler and the
-		' function returns Nothing.
+		' function returns it unchanged.
 		i = Asc(Mid(JJ, 1, 1))
 		If i = 34 Then
 			i = Asc(Right(JJ, 1))
 			' Only text that both starts and ends with a double quote is stripped. Any other input
-			' returns Nothing, not the original text.
+			' is returned unchanged.
 			If i = 34 Then
 				Res = CStr(Len(JJ))
 				' This drops the first and last characters. For example, "abc" in quotes (length

@@ -1,5 +1,6 @@
 Option Strict Off
 Option Explicit On
+Imports System.Drawing
 Imports System.IO
 Imports System.Linq
 Imports System.Reflection
@@ -52,6 +53,14 @@ Public Class CsgTests
         Assert.Equal(CShort((row + 4) * colHgt + top), Field(csg, "yCSGG2"))
         Assert.Equal(CShort(colWid * 5 / 1.57), Field(csg, "xCSGG1"))
         Assert.Equal(CShort(colWid * 15 / 1.57), Field(csg, "xCSGG2"))
+
+        ' trigger 3 and trigger 2 share modes 3 and 4, so moving from one to the other keeps mode 4
+        ProgramHost.Run(Sub()
+                            main.rbCSGTrig3.Checked = True : main.rbCSGMode4.Checked = True
+                            main.rbCSGTrig2.Checked = True
+                        End Sub)
+        Assert.True(ProgramHost.Run(Function() main.rbCSGMode4.Checked))
+        Assert.Equal({2, 4}, {csgItem(30).type, csgItem(30).mode})
     End Sub
 
     <Fact>
@@ -61,16 +70,26 @@ Public Class CsgTests
         ProgramHost.Run(Sub()
                             main.tbGStart.Text = "5" : main.tbGWidth.Text = "10" : main.tbGHeight.Text = "4"
                             main.tbCSGTrigger.Text = "TOTAL"
+                            main.rbCSGEllipse.Checked = True
                         End Sub)
         Dim colWid As Double = Field(csg, "colWid")
         Dim edge As Integer = CInt(Field(csg, "xCSGG2")), middle As Integer = CInt((Field(csg, "yCSGG1") + Field(csg, "yCSGG2")) / 2)
         Dim target As Integer = CInt(colWid * 20 / 1.57)
 
+        Dim below As Bitmap = Nothing
         ProgramHost.Run(Sub()
                             Mouse(csg, "OnMouseMove", MouseButtons.None, edge, middle)
                             Mouse(csg, "OnMouseMove", MouseButtons.Right, target, middle)
+                            below = New Bitmap(csg.ClientSize.Width, csg.ClientSize.Height - csg.cmdPrintRcpt.Bottom - 5)
+                            Graphics.FromImage(below).CopyFromScreen(csg.PointToScreen(New Point(0, csg.cmdPrintRcpt.Bottom + 5)), Point.Empty, below.Size)
                             Mouse(csg, "OnMouseUp", MouseButtons.Right, target, middle)
                         End Sub)
+        ' the ellipse drawn while dragging fills its box only, so nothing is drawn below the Print button
+        For x As Integer = 0 To below.Width - 1
+            For y As Integer = 0 To below.Height - 1
+                Assert.NotEqual(Color.Black.ToArgb(), below.GetPixel(x, y).ToArgb())
+            Next
+        Next
 
         Assert.Equal({"5", "15"}, ProgramHost.Run(Function() {main.tbGStart.Text, main.tbGWidth.Text}))
         Assert.Equal({5, 15}, {csgItem(31).csgBox.start, csgItem(31).csgBox.width})

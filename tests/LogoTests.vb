@@ -98,6 +98,8 @@ Public Class LogoTests
         Dim main As frmMain = ProgramHost.Main()
         Dim folder As String = NewFormat(main)
         ProgramHost.Run(Sub()
+                            ' margin message options as Open reads them, kept while the margin message is off
+                            bytLegacyOptionsLB = 5
                             main.chkTL.CheckState = CheckState.Checked : main.tbTLFile.Text = MakeLogo(folder, "top.lgo", 16, 4)
                             frmLCOptions.DefInstance.Show()
                             frmLCOptions.DefInstance.tbParamTLs.Text = "30"
@@ -105,6 +107,7 @@ Public Class LogoTests
                         End Sub)
         Assert.Empty(ProgramHost.Run(Sub() frmLCOptions.DefInstance.cmdApply.PerformClick()))
         Assert.Equal({30, 40}, {topLogoRecord.s, topLogoRecord.p})
+        Assert.Equal(CByte(5), bytLegacyOptionsLB)
 
         ProgramHost.Run(Sub() frmLCOptions.DefInstance.tbParamTLs.Text = CStr(TL_PARAM_S_MAX + 1))
         Dim messages As List(Of String) = ProgramHost.Run(Sub() frmLCOptions.DefInstance.cmdApply.PerformClick())
